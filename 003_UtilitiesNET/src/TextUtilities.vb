@@ -1,0 +1,131 @@
+Option Explicit On
+
+Imports System
+
+Module TextUtilities
+    Public ReadOnly Property ThisDrawing() As ZWCAD.ZcadDocument
+        Get
+            Dim MyDwg As ZwSoft.ZwCAD.ApplicationServices.Document = ZwSoft.ZwCAD.ApplicationServices.Core.Application.DocumentManager.MdiActiveDocument
+            Return MyDwg.ZcadDocument
+        End Get
+    End Property
+
+    Function GetSubStrings(ByVal Text As String, ByVal SepChar As String) As String()
+        Dim TextLen As Long, S As String, Pos As Long, i As Integer, List() As String
+        Dim Done As Boolean
+        Pos = InStr(Text, SepChar)
+        If Pos = 0 Then
+            ReDim List(0)
+            List(0) = Text
+        Else
+            TextLen = Len(Text)
+
+            i = 0
+            S = Text
+            Done = False
+            Do Until Done
+                Pos = InStr(S, SepChar)
+                If Pos = 0 Then
+                    Done = True
+                    If (S <> "") Then
+                        ReDim Preserve List(UBound(List) + 1)
+                        List(UBound(List)) = S
+                        S = Mid(S, Pos + 1)
+                    End If
+                ElseIf (Pos = 1) Then
+                    S = Mid(S, 2)
+                Else
+                    If (i = 0) Then
+                        ReDim List(0)
+                    Else
+                        ReDim Preserve List(UBound(List) + 1)
+                    End If
+                    List(UBound(List)) = Left(S, Pos - 1)
+                    S = Mid(S, Pos + 1)
+                End If
+                If (S = "") Then Done = True
+                i = i + 1
+            Loop
+        End If
+        GetSubStrings = List
+
+    End Function
+
+    Function UserFormat(ByVal num As Double, ByVal dec As Integer) As String
+        UserFormat = ThisDrawing.Utility().RealToString(num, ZWCAD.ZcUnits.zcDecimal, dec)
+    End Function
+
+    Public Function EncodeSimple(ByVal Text As String) As String
+        Dim i As Integer, Length As Integer, S As String, q As String
+        Length = Text.Length
+        EncodeSimple = ""
+        Dim LetterIndex As Integer
+        For i = 1 To Length
+            S = Text.Substring(i - 1, 1)
+            LetterIndex = InStr(SimpleAlphabet, S)
+
+            If LetterIndex > 0 Then
+                If (i Mod 2) = 0 Then
+                    q = SimpleCode1.Substring(LetterIndex - 1, 1)
+                Else
+                    q = SimpleCode2.Substring(LetterIndex - 1, 1)
+                End If
+            Else
+                q = S
+            End If
+            EncodeSimple = EncodeSimple & q
+        Next
+    End Function
+
+    Public Function Encode(ByVal Text As String) As String
+        Dim i As Integer, Length As Integer, S As String, q As String
+        Length = Text.Length
+        Encode = ""
+        Dim LetterIndex As Integer
+        For i = 1 To Length
+            S = Text.Substring(i - 1, 1)
+            LetterIndex = InStr(Alphabet, S)
+
+            If LetterIndex > 0 Then
+                If (i Mod 2) = 0 Then
+                    q = Encode_1.Substring(LetterIndex - 1, 1)
+                Else
+                    q = Encode_2.Substring(LetterIndex - 1, 1)
+                End If
+            Else
+                q = S
+            End If
+            Encode = Encode & q
+        Next
+    End Function
+
+    Public Function Decode(ByVal Text As String) As String
+        Dim i As Integer, Length As Integer, S As String, q As String
+        Dim h As Integer, w As Integer, z As Integer
+        Length = Text.Length
+        h = Alphabet.Length
+        z = Convert.ToInt32(Text.Substring(0, 2))
+        Text = Text.Substring(2, Length - 2)
+        Decode = ""
+        For i = 1 To Length - 2
+            S = Text.Substring(i - 1, 1)
+            Select Case i Mod 3
+                Case 0
+                    w = InStr(Encode_1, S)
+                Case 1
+                    w = InStr(Encode_2, S)
+                Case Else
+                    w = InStr(Encode_3, S)
+            End Select
+            If w > 0 Then
+                w = w - 1
+                w = w - z
+                If w < 0 Then w = w + h
+                q = Alphabet.Substring(w, 1)
+            Else
+                q = S
+            End If
+            Decode = Decode & q
+        Next
+    End Function
+End Module

@@ -1,0 +1,4 @@
+Partial Class UserForm1
+    Inherits System.Windows.Forms.Form
+
+End Class
