@@ -24,7 +24,7 @@ Partial Public Class UserForm1
                 With PDim5
                     ' Shows the stored value again and selects all of it, so the next keystroke
                     ' replaces it.
-                    .Text = UserFormat(Cfg.ColDims(row, Col))
+                    .Text = UserFormat(Cfg.ColDims(row, Col), 1)
                     .Focus()
                     .SelectionStart = 0
                     .SelectionLength = Len(.Text)
@@ -35,7 +35,7 @@ Partial Public Class UserForm1
 
                 UpdateColDims()
 
-                NewText = UserFormat(Val(NewText))
+                NewText = UserFormat(Val(NewText), 1)
 
                 PDim5.Text = NewText
             End If
@@ -56,7 +56,7 @@ Partial Public Class UserForm1
             e.Cancel = CheckColumnDim(NewText, row, Col)
             If e.Cancel Then
                 With PDim6
-                    .Text = UserFormat(Cfg.ColDims(row, Col))
+                    .Text = UserFormat(Cfg.ColDims(row, Col), 1)
                     .Focus()
                     .SelectionStart = 0
                     .SelectionLength = Len(.Text)
@@ -66,7 +66,7 @@ Partial Public Class UserForm1
 
                 UpdateColDims()
 
-                NewText = UserFormat(Val(NewText))
+                NewText = UserFormat(Val(NewText), 1)
 
                 PDim6.Text = NewText
             End If

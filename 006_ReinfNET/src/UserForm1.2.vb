@@ -77,7 +77,7 @@ Partial Public Class UserForm1
 
     '-----------------------------------------------------------------------
 
-    Private Sub MultOperator_Validating(sender As Object, e As ComponentModel.CancelEventArgs)
+    Private Sub MultOperator_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
 
         ' The symbol must not be blank. Blank input puts back the last accepted symbol and selects
         ' it for retyping.
@@ -330,7 +330,7 @@ Partial Public Class UserForm1
 
     '-----------------------------------------------------------------------
 
-    Private Sub EndingsLength_Validating(sender As Object, e As ComponentModel.CancelEventArgs)
+    Private Sub EndingsLength_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
 
         Dim NewString, OldString As String
         Dim ReturnFldString As String
@@ -383,7 +383,7 @@ Partial Public Class UserForm1
 
     '----------------------------------------------------------------------------------------------------
 
-    Private Sub EndNumHeight_Validating(sender As Object, e As ComponentModel.CancelEventArgs)
+    Private Sub EndNumHeight_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
 
         Dim NewString, OldString As String
         Dim ReturnFldString As String
@@ -428,7 +428,7 @@ Partial Public Class UserForm1
 
     '----------------------------------------------------------------------------------------------------
 
-    Private Sub BoxLength_Validating(sender As Object, e As ComponentModel.CancelEventArgs)
+    Private Sub BoxLength_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
 
         Dim NewString, OldString As String
         Dim ReturnFldString As String
@@ -473,7 +473,7 @@ Partial Public Class UserForm1
 
     '----------------------------------------------------------------------------------------------------
 
-    Private Sub Boxheight_Validating(sender As Object, e As ComponentModel.CancelEventArgs)
+    Private Sub Boxheight_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
 
         Dim NewString, OldString As String
         Dim ReturnFldString As String
