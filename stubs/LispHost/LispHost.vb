@@ -10,7 +10,14 @@ Module LispHost
             Console.Error.WriteLine("Usage: LispHost <plug-in.dll> <LISP name> [argument ...]")
             Return 2
         End If
-        Dim plugin = Assembly.LoadFrom(IO.Path.GetFullPath(args(0)))
+        Dim pluginPath = IO.Path.GetFullPath(args(0))
+        ' Like the host, find what the plug-in uses beside the plug-in.
+        AddHandler AppDomain.CurrentDomain.AssemblyResolve,
+            Function(sender, e)
+                Dim beside = IO.Path.Combine(IO.Path.GetDirectoryName(pluginPath), New AssemblyName(e.Name).Name & ".dll")
+                Return If(IO.File.Exists(beside), Assembly.LoadFrom(beside), Nothing)
+            End Function
+        Dim plugin = Assembly.LoadFrom(pluginPath)
         Dim target As MethodInfo = Nothing
         For Each t In plugin.GetExportedTypes()
             For Each m In t.GetMethods(BindingFlags.Public Or BindingFlags.Static)
