@@ -6,7 +6,7 @@ Imports Autodesk.AutoCAD.Runtime
 ''' between module-level variables and HKEY_CURRENT_USER values under a version-specific key. In
 ''' each Read routine, a bit in Bits selects one settings group.
 ''' </summary>
-Module Cfg
+Public Module Cfg
 
 #Region "Functions for GenssOptions"
     ''' <summary>
@@ -1532,7 +1532,7 @@ L0:
         My.Computer.Registry.SetValue(subKey, keyname, Value1)
 
         keyname = "XnumUpdateFlags"
-        My.Computer.Registry.SetValue(subKey, keyname, Value1)
+        Value1 = My.Computer.Registry.GetValue(subKey, keyname, "")
         ValX = Val(Value1)
         ' Only bit 1 of ValX is set or cleared to match XnumUpdateQuestion, and higher bits pass
         ' through. For example, ValX = 3 with XnumUpdateQuestion "0" gives 2, and ValX = 4 with
@@ -1692,8 +1692,8 @@ L0:
 
         EraseSlengths = objArray(0)
         HideTotlen = objArray(1)
-        EraseExtdim = objArray(3)
-        DrawLeader = objArray(4)
+        EraseExtdim = objArray(2)
+        DrawLeader = objArray(3)
 
         ReadRtConvFlags = True
         Exit Function

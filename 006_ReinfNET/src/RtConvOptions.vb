@@ -13,6 +13,10 @@ Public Class RtConvOptions
     End Sub
 
     Private Sub OK_Click(sender As Object, e As EventArgs) Handles OK.Click
+        EraseSlengths = IIf(CheckBox1.Checked, "1", "0")
+        HideTotlen = IIf(CheckBox2.Checked, "1", "0")
+        EraseExtdim = IIf(CheckBox3.Checked, "1", "0")
+        DrawLeader = IIf(CheckBox4.Checked, "1", "0")
         WriteRtConvFlags()
         ' VbRet is 1 after OK and 0 after Cancel.
         VbRet = 1

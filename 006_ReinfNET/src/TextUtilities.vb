@@ -3,7 +3,7 @@ Imports Autodesk.AutoCAD.Interop.Common
 Imports Autodesk.AutoCAD.Geometry
 Imports Autodesk.AutoCAD.Runtime
 
-Module TextUtilities
+Public Module TextUtilities
     ' The TextUtilities module contains useful functions to deal with text.
     ' Regarding Dimensions:
     ' Since REINF.NET deals with numbers that represent "real" lengths,

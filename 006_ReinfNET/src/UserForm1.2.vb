@@ -59,7 +59,7 @@ Partial Public Class UserForm1
 
     '-----------------------------------------------------------------------
 
-    Private Sub Sep_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Sep_TextChanged(sender As Object, e As EventArgs) Handles Sep.TextChanged
 
         ' Each keystroke is copied straight into the setting without checks, so an empty separator
         ' is accepted.
@@ -77,7 +77,7 @@ Partial Public Class UserForm1
 
     '-----------------------------------------------------------------------
 
-    Private Sub MultOperator_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub MultOperator_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MultOperator.Validating
 
         ' The symbol must not be blank. Blank input puts back the last accepted symbol and selects
         ' it for retyping.
@@ -191,7 +191,7 @@ Partial Public Class UserForm1
 
     '-------------------------------------------------------------------------
 
-    Private Sub DrawEndingsFlag_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub DrawEndingsFlag_CheckedChanged(sender As Object, e As EventArgs) Handles DrawEndingsFlag.CheckedChanged
 
         ' This writes the flag back as "1"/"0". Filling the page from stored values therefore
         ' writes back the same value.
@@ -228,7 +228,7 @@ Partial Public Class UserForm1
 
     '-----------------------------------------------------------------------
 
-    Private Sub EndNumFlag_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub EndNumFlag_CheckedChanged(sender As Object, e As EventArgs) Handles EndNumFlag.CheckedChanged
 
         If EndNumFlag.Checked = True Then
 
@@ -281,7 +281,7 @@ Partial Public Class UserForm1
 
     '--------------------------------------------------------------------------------
 
-    Private Sub EndNumBoxFlag_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub EndNumBoxFlag_CheckedChanged(sender As Object, e As EventArgs) Handles EndNumBoxFlag.CheckedChanged
 
         If EndNumBoxFlag.Checked = True Then
 
@@ -330,7 +330,7 @@ Partial Public Class UserForm1
 
     '-----------------------------------------------------------------------
 
-    Private Sub EndingsLength_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub EndingsLength_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles EndingsLength.Validating
 
         Dim NewString, OldString As String
         Dim ReturnFldString As String
@@ -383,7 +383,7 @@ Partial Public Class UserForm1
 
     '----------------------------------------------------------------------------------------------------
 
-    Private Sub EndNumHeight_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub EndNumHeight_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles EndNumHeight.Validating
 
         Dim NewString, OldString As String
         Dim ReturnFldString As String
@@ -428,7 +428,7 @@ Partial Public Class UserForm1
 
     '----------------------------------------------------------------------------------------------------
 
-    Private Sub BoxLength_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub BoxLength_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles BoxLength.Validating
 
         Dim NewString, OldString As String
         Dim ReturnFldString As String
@@ -473,7 +473,7 @@ Partial Public Class UserForm1
 
     '----------------------------------------------------------------------------------------------------
 
-    Private Sub Boxheight_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub Boxheight_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles BoxHeight.Validating
 
         Dim NewString, OldString As String
         Dim ReturnFldString As String
@@ -516,7 +516,7 @@ Partial Public Class UserForm1
 
     End Sub
 
-    Private Sub ComBlock_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ComBlock_CheckedChanged(sender As Object, e As EventArgs) Handles ComBlock.CheckedChanged
 
         If ComBlock.Checked = True Then
 

@@ -199,17 +199,17 @@ Partial Public Class UserForm1
     Private Sub SlenOrientation_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SlenOrientation.SelectedIndexChanged
         RfBarSlenHoriz = UserFormat(SlenOrientation.SelectedIndex, 0)
     End Sub
-    Private Sub SlenDir_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub SlenDir_SelectedIndexChanged(sender As Object, e As EventArgs) Handles SlenDir.SelectedIndexChanged
         RfBarSlenDir = UserFormat(SlenDir.SelectedIndex, 0)
     End Sub
 
-    Private Sub SlenDet_Click(sender As Object, e As EventArgs)
+    Private Sub SlenDet_Click(sender As Object, e As EventArgs) Handles SlenDet.Click
         ' ShowModalDialog shows the form as a modal dialog over the AutoCAD window.
         Dim userform2 As New UserForm2
         AcadApp.ShowModalDialog(userform2)
     End Sub
 
-    Private Sub TotlPrefix_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TotlPrefix_TextChanged(sender As Object, e As EventArgs) Handles TotlPrefix.TextChanged
         TotLenPrefix = Me.TotlPrefix.Text
         TotlTextPreview()
     End Sub
@@ -376,7 +376,7 @@ Partial Public Class UserForm1
 
         DclPrec.SelectedIndex = idx
     End Sub
-    Private Sub ACI_Details_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ACI_Details_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ACI_Details.Click
 
         Dim userform4 As New UserForm4
 
@@ -512,7 +512,7 @@ Partial Public Class UserForm1
         End If
     End Sub
 
-    Private Sub DiamText_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub DiamText_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles DiamText.Validating
 
         Dim defvalue As String
         Dim txt2val As String
@@ -550,7 +550,7 @@ Partial Public Class UserForm1
         End If
 
     End Sub
-    Private Sub SlashText_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub SlashText_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SlashText.Validating
 
         Dim txt2val As String
 
@@ -617,7 +617,7 @@ Partial Public Class UserForm1
             TrailFlag = "0"
         End If
     End Sub
-    Private Sub DclPrec_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub DclPrec_SelectedIndexChanged(sender As Object, e As EventArgs) Handles DclPrec.SelectedIndexChanged
         Dim placeholder As Integer
         Dim dummystr As String
 
@@ -860,7 +860,7 @@ Partial Public Class UserForm1
     End Sub
 
 
-    Private Sub InWild_Validating(sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub InWild_Validating(sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles InWild.Validating
 
         Dim txt2val As String
         ' The default is Wild2 as FillPage4 set it. Accepted text updates HiddenWildIn or
@@ -885,7 +885,7 @@ Partial Public Class UserForm1
             End If
         End If
     End Sub
-    Private Sub UpWild_Validating(sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub UpWild_Validating(sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles UpWild.Validating
 
         Dim txt2val As String
         ' The default is Wild1 as FillPage4 set it. Accepted text does not update Wild1, so a

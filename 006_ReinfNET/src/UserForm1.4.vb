@@ -1,0 +1,119 @@
+Partial Public Class UserForm1
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' The preset chosen on page 3 (ProFlag) selects which set of texts and letters is used:
+    ''' British "2" and Qatar "5" use the British letter, German "4" the German set, and the
+    ''' British, American and Qatar presets the foreign (B) texts.
+    ''' </summary>
+    Private Function UseBritishStandards() As Boolean
+        Return ProFlag = "2" Or ProFlag = "5"
+    End Function
+    Private Function UseGermanStandards() As Boolean
+        Return ProFlag = "4"
+    End Function
+    Private Function UseForeignStandards() As Boolean
+        Return ProFlag = "2" Or ProFlag = "3" Or ProFlag = "5"
+    End Function
+
+    Public Sub FillPage1()
+        If UseForeignStandards() Then
+            PosText1.Text = StandardText1B
+            PosText2.Text = StandardText2B
+            PosText3.Text = StandardText3B
+            PosText4.Text = StandardText4B
+            PosText5.Text = StandardText5B
+            PosText6.Text = StandardText6B
+            PosText7.Text = StandardText7B
+        ElseIf UseGermanStandards() Then
+            PosText1.Text = StandardText1D
+            PosText2.Text = StandardText2D
+            PosText3.Text = StandardText3D
+            PosText4.Text = StandardText4D
+            PosText5.Text = StandardText5D
+            PosText6.Text = StandardText6D
+            PosText7.Text = StandardText7D
+        Else
+            PosText1.Text = StandardText1
+            PosText2.Text = StandardText2
+            PosText3.Text = StandardText3
+            PosText4.Text = StandardText4
+            PosText5.Text = StandardText5
+            PosText6.Text = StandardText6
+            PosText7.Text = StandardText7
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The same rules as PosText6_Validating, for the first five texts: the text of the active
+    ''' standards set is kept, and a blank text is refused and put back.
+    ''' </summary>
+    Private Sub PosTextCheck(Box As TextBox, ByRef Std As String, ByRef StdB As String, ByRef StdD As String)
+        Dim txt2val As String = Box.Text
+        If AllBlanks(txt2val) Then
+            MsgBox("Λάθος: το κείμενο δεν μπορεί να είναι κενό!", MsgBoxStyle.Critical)
+            If UseForeignStandards() Then
+                Box.Text = StdB
+            ElseIf UseGermanStandards() Then
+                Box.Text = StdD
+            Else
+                Box.Text = Std
+            End If
+            Box.Focus()
+            Box.SelectionStart = 0
+            Box.SelectionLength = Len(Box.Text)
+        ElseIf UseForeignStandards() Then
+            StdB = txt2val
+        ElseIf UseGermanStandards() Then
+            StdD = txt2val
+        Else
+            Std = txt2val
+        End If
+    End Sub
+    Private Sub PosText1_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles PosText1.Validating
+        PosTextCheck(PosText1, StandardText1, StandardText1B, StandardText1D)
+    End Sub
+    Private Sub PosText2_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles PosText2.Validating
+        PosTextCheck(PosText2, StandardText2, StandardText2B, StandardText2D)
+    End Sub
+    Private Sub PosText3_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles PosText3.Validating
+        PosTextCheck(PosText3, StandardText3, StandardText3B, StandardText3D)
+    End Sub
+    Private Sub PosText4_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles PosText4.Validating
+        PosTextCheck(PosText4, StandardText4, StandardText4B, StandardText4D)
+    End Sub
+    Private Sub PosText5_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles PosText5.Validating
+        PosTextCheck(PosText5, StandardText5, StandardText5B, StandardText5D)
+    End Sub
+
+    Private Sub MultiPage1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles MultiPage1.SelectedIndexChanged
+        DefPage = MultiPage1.SelectedIndex
+    End Sub
+
+    ''' <summary>
+    ''' OK saves the page and every setting, as Form1 does. Cancel writes nothing.
+    ''' </summary>
+    Private Sub OK_Click(sender As Object, e As EventArgs) Handles OK.Click
+        DefPage = MultiPage1.SelectedIndex
+        WriteCfgData()
+        Close()
+    End Sub
+
+    Private Sub Cancel_Click(sender As Object, e As EventArgs) Handles Cancel.Click
+        Close()
+    End Sub
+
+    ''' <summary>
+    ''' After a Yes every page gets its default values. The lists are emptied first, because the
+    ''' FillPage routines add their items again.
+    ''' </summary>
+    Private Sub ResetButton_Click(sender As Object, e As EventArgs) Handles ResetButton.Click
+        If MsgBox("Να γίνει επαναφορά των αρχικών τιμών σε όλες τις σελίδες;", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Επαναφορά") <> MsgBoxResult.Yes Then Exit Sub
+        For Each Box As ComboBox In New ComboBox() {RfTxtPosition, RfNameOrientation, SlenOrientation, SlenDir, UnitsSlen, UnitsTotl, dec_m, dec_cm, dec_mm, UnitsPresetMethod, DclPrec, HiddenOptions, HiddenUpList, HiddenInList}
+            Box.Items.Clear()
+        Next
+        ReadDefaultValues(PageBits)
+        FillAllPages()
+    End Sub
+
+End Class
