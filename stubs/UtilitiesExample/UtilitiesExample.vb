@@ -1,7 +1,7 @@
 ' Example caller of 003_UtilitiesNET, standing for the product's part that opens the "program
 ' information" dialog: inside the ZWCAD stand-in (one drawing open, support folders from
 ' ZWCAD_SUPPORT), it shows Utilities.NET's Form1 modally on an STA thread, as the host does, and
-' prints how the dialog was closed. Started by stubs/UtilitiesExample/start.
+' prints how the dialog was closed. Started by stubs/start with the sample "utilities".
 Module UtilitiesExample
     Function Main() As Integer
         Dim result As DialogResult
