@@ -34,8 +34,8 @@ Public Module Cfg
     Public MultipleDwg As Boolean
     Public NumStep As Integer
     Public GlobalInt As Integer
-    Public SlabNumList() As Object
-    Public SlabLettersList() As Object
+    Public SlabNumList() As String
+    Public SlabLettersList() As String
     Public SlabPictures(29) As Bitmap
     Public ZoelPictures(3) As Bitmap
     Public InitNumber As String
@@ -50,10 +50,10 @@ Public Module Cfg
     Public HelpFileHwnd As Integer
     Public VbRet As Integer
     Public SlabSelResult As Integer
-    Public ZoelRet As Integer
+    Public RenveriaRet As Integer
 
     'from Macro Shelf
-    Public ZoelTypeCreation As Boolean
+    Public RenveriaTypeCreation As Boolean
     Public FirstTime As Boolean
 
     Public Const RegItems As Integer = 30
@@ -225,6 +225,7 @@ ErrHandler:
         Buffer = LineInput(1)
         Buffer = LineInput(1)
         SlabType = Buffer
+        SlabIndex = GetSlabIndex(SlabType)
 
         Buffer = LineInput(1)
         Buffer = LineInput(1)

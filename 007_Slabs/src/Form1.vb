@@ -100,7 +100,7 @@ Public Class Form1
         'which also shows the error message.
         If Not Cfg.FirstRun Then
             Dim txt As String
-            txt = nx.Value
+            txt = nx.Text
             If txt <> Cfg.TempData(1) Then
                 e.Cancel = CheckOpeningNumber(txt, "x")
                 If e.Cancel Then
@@ -110,7 +110,7 @@ Public Class Form1
                         .Select()
                     End With
                 Else
-                    Cfg.TempData(1) = nx.Value
+                    Cfg.TempData(1) = txt
                 End If
             End If
         End If
@@ -330,7 +330,7 @@ Public Class Form1
         'which also shows the error message.
         If Not Cfg.FirstRun Then
             Dim txt As String
-            txt = ny.Value
+            txt = ny.Text
             If txt <> Cfg.TempData(2) Then
                 e.Cancel = CheckOpeningNumber(txt, "y")
                 If e.Cancel Then
@@ -340,7 +340,7 @@ Public Class Form1
                         .Select()
                     End With
                 Else
-                    Cfg.TempData(2) = ny.Value
+                    Cfg.TempData(2) = txt
                 End If
             End If
         End If
@@ -702,6 +702,14 @@ Public Class Form1
     Private Sub PlastType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlastType.Click
         Dim SlaType As New Form3
         SlaType.ShowDialog()
+        ' The catalogue may have added, removed or chosen types (item 28): the combo follows it.
+        For i As Short = PlTypeNo.Items.Count + 1 To UBound(Cfg.PlastTypeList)
+            PlTypeNo.Items.Add(Str(i))
+        Next i
+        Call UpdateSlab(Cfg.RegData(10))
+        Do While PlTypeNo.Items.Count > UBound(Cfg.PlastTypeList)
+            PlTypeNo.Items.RemoveAt(PlTypeNo.Items.Count - 1)
+        Loop
     End Sub
 
     Private Sub PlOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlOptions.Click

@@ -8,7 +8,7 @@ Public Class Form3
     Private Sub PtypeNo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles PtypeNo.SelectedIndexChanged
         Dim i As Integer
         ' The combo index starts at 0, while type numbers start at 1.
-        i = PtypeNo.SelectedIndex + 1 : RegData(28) = UserFormat(i)
+        i = PtypeNo.SelectedIndex + 1 : RegData(28) = UserFormat(i, 0)
         FillPlTypeData(i)
     End Sub
 
@@ -19,7 +19,7 @@ Public Class Form3
             Laxis.Text = UserFormat(.AxLength, 1) : Radius.Text = UserFormat(.FilRad, 1)
             ' Only numbers above 10 are user types. The ten predefined types stay read-only.
             If i > 10 Then PlEdit.Enabled = True Else PlEdit.Enabled = False
-            Frame1.Text = "Διαστάσεις Τύπου " & UserFormat(i) & "  ( " & .Desc & " )"
+            Frame1.Text = "Διαστάσεις Τύπου " & UserFormat(i, 0) & "  ( " & .Desc & " )"
         End With
     End Sub
 
@@ -80,7 +80,7 @@ Public Class Form3
             oForm3b = Nothing
             If RenveriaRet = 1 Then
                 ' A newly created type is the last entry, so it becomes the selected one.
-                RegData(28) = UserFormat(UBound(PlastTypeList))
+                RegData(28) = UserFormat(UBound(PlastTypeList), 0)
                 FillForm3()
             End If
         End If
@@ -102,7 +102,7 @@ Public Class Form3
         PtypeNo.Items.Clear()
 
         For i = 0 To UT - 1
-            PtypeNo.Items.Add(UserFormat(i + 1))
+            PtypeNo.Items.Add(UserFormat(i + 1, 0))
         Next i
 
         ' RegData(28) keeps the selected type number as text, counted from 1, so the combo index
