@@ -2,7 +2,7 @@ Option Explicit On
 
 Imports System
 
-Module TextUtilities
+Public Module TextUtilities
     Public ReadOnly Property ThisDrawing() As ZWCAD.ZcadDocument
         Get
             Dim MyDwg As ZwSoft.ZwCAD.ApplicationServices.Document = ZwSoft.ZwCAD.ApplicationServices.Core.Application.DocumentManager.MdiActiveDocument
@@ -11,7 +11,7 @@ Module TextUtilities
     End Property
 
     Function GetSubStrings(ByVal Text As String, ByVal SepChar As String) As String()
-        Dim TextLen As Long, S As String, Pos As Long, i As Integer, List() As String
+        Dim TextLen As Long, S As String, Pos As Long, i As Integer, List(-1) As String
         Dim Done As Boolean
         Pos = InStr(Text, SepChar)
         If Pos = 0 Then
@@ -53,6 +53,66 @@ Module TextUtilities
 
     Function UserFormat(ByVal num As Double, ByVal dec As Integer) As String
         UserFormat = ThisDrawing.Utility().RealToString(num, ZWCAD.ZcUnits.zcDecimal, dec)
+    End Function
+
+    Public Function Atof(ByVal Snum As String) As Double
+        ' Only the first comma becomes a dot, so "1,5" gives 1.5.
+        Dim ComPos As Short
+        ComPos = InStr(Snum, ",")
+        If ComPos = 0 Then
+            Atof = Val(Snum)
+        Else
+            Mid(Snum, ComPos, 1) = "."
+            Atof = Val(Snum)
+        End If
+    End Function
+
+    Public Function TrailZero(ByVal num) As String
+        ' One decimal, dropped when it is zero: 2.5 gives "2.5" and 2.0 gives "2".
+        Dim Dum As String
+        Dum = ThisDrawing.Utility().RealToString(CType(num, Double), ZWCAD.ZcUnits.zcDecimal, 1)
+        If Right(Dum, 1) = "0" Then Dum = ThisDrawing.Utility().RealToString(CType(num, Double), ZWCAD.ZcUnits.zcDecimal, 0)
+        TrailZero = Dum
+    End Function
+
+    Public Function TrailManyZero(ByVal Num As Object, ByVal Dec As Integer) As String
+        ' Strips trailing zeros; with only the separator left the value is formatted with none.
+        Dim LastZero As Boolean
+        Dim StrNum As String
+        StrNum = ThisDrawing.Utility().RealToString(CType(Num, Double), ZWCAD.ZcUnits.zcDecimal, Dec)
+        ' Only a text with a decimal separator has zeros to strip.
+        LastZero = (InStr(StrNum, ".") = 0 And InStr(StrNum, ",") = 0)
+        While LastZero = False
+            If Right(StrNum, 1) = "0" Then
+                StrNum = Left(StrNum, Len(StrNum) - 1)
+            Else
+                LastZero = True
+            End If
+        End While
+        If Right(StrNum, 1) = "," Or Right(StrNum, 1) = "." Then
+            StrNum = ThisDrawing.Utility().RealToString(CType(Num, Double), ZWCAD.ZcUnits.zcDecimal, 0)
+        End If
+        TrailManyZero = StrNum
+    End Function
+
+    Public Function IsMember(ByRef Slist() As String, ByRef Item As String) As Boolean
+        IsMember = (SlistIndex(Slist, Item) >= 0)
+    End Function
+
+    Public Function ElementIndex(ByRef Slist() As String, ByRef Item As String) As Short
+        ElementIndex = SlistIndex(Slist, Item)
+    End Function
+
+    Public Function SlistIndex(ByVal Slist() As String, ByVal Item As String) As Integer
+        ' The index of the first match, or -1 when there is none.
+        Dim i As Integer
+        For i = LBound(Slist) To UBound(Slist)
+            If Slist(i) = Item Then
+                SlistIndex = i
+                Exit Function
+            End If
+        Next
+        SlistIndex = -1
     End Function
 
     Public Function EncodeSimple(ByVal Text As String) As String

@@ -15,8 +15,8 @@ Public Module Cfg
     Public UseTType As Boolean
     Public WriteDimsFlag As Boolean
     Public EditBeamFlag As Boolean
-    Public BeamNumList() As Object
-    Public BeamLettersList() As Object
+    Public BeamNumList() As String
+    Public BeamLettersList() As String
     Public ReinfLine(5) As String
     Public DiamList(14) As String
     Public InitNumber As String
@@ -568,6 +568,7 @@ Error_Handler:
             SdItems = ReinfList(1)
             SdDiam = ReinfList(2)
             SdCom = ReinfList(3)
+            If SdCom = " " Then SdCom = ""
             ValName = "ReinfFlags"
             ValString = My.Computer.Registry.GetValue(SubName, ValName, "")
             ReinfFlagList = GetSubStrings(ValString, ",")
@@ -824,8 +825,8 @@ Error_Handler:
             If WriteReinf Then
                 ValString = UpItems & "," & UpDiam & ","
                 ' Empty fields become a single space, and the module fields themselves are
-                ' changed. After saving, UpCom, DnCom, StItems, StCom and ComCom hold " " rather
-                ' than "", and ReadReinfDefValues maps them back.
+                ' changed. After saving, UpCom, DnCom, StItems, StCom, ComCom and SdCom hold " "
+                ' rather than "", and ReadReinfDefValues maps them back.
                 If UpCom = "" Then UpCom = " "
                 ValString = ValString & UpCom & "," & DnItems & "," & DnDiam & ","
                 If DnCom = "" Then DnCom = " "
@@ -834,6 +835,7 @@ Error_Handler:
                 If StCom = "" Then StCom = " "
                 If ComCom = "" Then ComCom = " "
                 ValString = ValString & StCom & "," & ComCom & "," & PlusSym
+                If SdCom = "" Then SdCom = " "
                 ' ReinfValues carries the twelve main fields plus the four side fields; the side
                 ' fields are also stored on their own under ReinfSideValues.
                 ValString = ValString & "," & SdFlag & "," & SdItems & "," & SdDiam & "," & SdCom

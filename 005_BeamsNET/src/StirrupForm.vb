@@ -47,10 +47,10 @@ Public Class StirrupForm
         ' DiamList is 1-based and must list the diameters in the same order as the combo items,
         ' hence the +1.
         Cfg.LStDiam = Cfg.DiamList(LDiam.SelectedIndex + 1)
-        Cfg.RStDiam = Cfg.LStDiam
         ' While loading, the right combo and the labels are set by FillDiams and by the end of
         ' Load.
         If Not FirstTime Then
+            Cfg.RStDiam = Cfg.LStDiam
             RDiam.SelectedIndex = SlistIndex(Cfg.DiamList, Cfg.RStDiam) - 1
             LStText = CreateStText("L")
             StLeft.Text = LStText
@@ -262,8 +262,6 @@ Public Class StirrupForm
         Dim Dindex As Integer
         Dindex = SlistIndex(Cfg.DiamList, Cfg.LStDiam) - 1
         LDiam.SelectedIndex = Dindex
-        ' The LDiam handler has already copied Cfg.LStDiam into Cfg.RStDiam whenever the previous
-        ' line changed the selection, so this reads the left value.
         Dindex = SlistIndex(Cfg.DiamList, Cfg.RStDiam) - 1
         RDiam.SelectedIndex = Dindex
     End Sub

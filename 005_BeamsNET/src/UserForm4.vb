@@ -657,11 +657,6 @@ Public Class UserForm4
         BuildFlag.Checked = State
         If AttFlags(5) = "1" Then State = True Else State = False
         ReinfFlag.Checked = State
-        ' Reinf.Checked is set from AttFlags(5) first and from AttFlags(6) second. Its handler
-        ' rewrites AttFlags(6) each time the checked state changes.
-        If AttFlags(5) = "1" Then State = True Else State = False
-        Reinf.Checked = State
-
         If AttFlags(6) = "1" Then State = True Else State = False
         Reinf.Checked = State
 
