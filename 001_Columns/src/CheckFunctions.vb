@@ -126,12 +126,12 @@ Module CheckFunctions
         ' dialog runs only when PierRfConf is set.
         If PierRfConf = True Then
             Dim Warn1 As New Warning1
-            Autodesk.AutoCAD.ApplicationServices.Application.ShowModalDialog(Warn1)
             If PierRfUpd = True Then
                 Warn1.UpdText.Text = "διαφοροποίηση"
             Else
                 Warn1.UpdText.Text = "μη διαφοροποίηση"
             End If
+            Autodesk.AutoCAD.ApplicationServices.Application.ShowModalDialog(Warn1)
             PierUpdateCheck = PierRfUpd
         End If
         PierUpdateCheck = PierRfUpd

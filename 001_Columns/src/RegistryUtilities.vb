@@ -1,4 +1,4 @@
-Module RegistryUtilities
+Public Module RegistryUtilities
 
     Public ReadOnly Property ThisDrawing As Autodesk.AutoCAD.Interop.AcadDocument
         Get

@@ -11,13 +11,15 @@ Partial Public Class UserForm1
     ''' </summary>
     Private Sub UserForm1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        MultiPage1.SelectedIndex = CurrentPage
-
         ' Συμπλήρωση TileMode και CurrentLayout
         FillTiles()
 
         ' Συμπλήρωση πίνακα στοιχείων εγκάρσιας διατομής
         FillColumnArrays()
+        ' Every page's tiles hold their stored dimensions, so none reads as a changed entry.
+        For p As Integer = 0 To MaxColNo
+            For i As Integer = 1 To ColTypDimNo(p) : ColDimTiles(p, i).Text = UserFormat(ColDims(p, i), 1) : Next
+        Next
 
         ' Συμπλήρωση Γενικών Δεδομένων
 
@@ -92,7 +94,8 @@ Partial Public Class UserForm1
         ' The numbering step applies only to multiple insertion.
         EnableStep(DrawMultiple)
 
-        UpdatePage()
+        ' The saved page is selected once the tiles are filled; a change of page runs UpdatePage.
+        If MultiPage1.SelectedIndex <> CurrentPage Then MultiPage1.SelectedIndex = CurrentPage Else UpdatePage()
 
     End Sub
 

@@ -9,10 +9,10 @@ Public Class UserForm2
     Private Sub RotationFlagAction()
         ' When checked, the angle is given in the drawing, so the typed angle is disabled.
         If RotationCheck.Checked = False Then
-            Cfg.RotationFlag = False
+            Cfg.BlockRotFlag = False
             Angle.Enabled = True
         Else
-            Cfg.RotationFlag = True
+            Cfg.BlockRotFlag = True
             Angle.Enabled = False
         End If
     End Sub
@@ -29,15 +29,15 @@ Public Class UserForm2
             MsgBox("Πρέπει να δώσετε έναν αριθμό!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Λάθος!")
             e.Cancel = True
             With Angle
-                .Text = TrailZero(Cfg.ColAngle)
+                .Text = TrailZero(Cfg.BlockRotation)
                 .Focus()
                 .SelectionStart = 0
                 .SelectionLength = Len(.Text)
             End With
         Else
             e.Cancel = False
-            Cfg.ColAngle = Val(TextValue)
-            Angle.Text = TrailZero(Cfg.ColAngle)
+            Cfg.BlockRotation = Val(TextValue)
+            Angle.Text = TrailZero(Cfg.BlockRotation)
         End If
     End Sub
 
@@ -446,8 +446,8 @@ Public Class UserForm2
     Private Sub UserForm2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ComText As String
         Dim index As Int32
-        Angle.Text = TrailZero(Cfg.ColAngle)
-        If Cfg.RotationFlag Then
+        Angle.Text = TrailZero(Cfg.BlockRotation)
+        If Cfg.BlockRotFlag Then
             RotationCheck.Checked = True
         Else
             RotationCheck.Checked = False

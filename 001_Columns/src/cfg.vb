@@ -772,8 +772,8 @@ L0:
         Next
 
         If ColTypSymmetry(Page) Then
-            Dimos = Dimos & ",0"
-        Else : Dimos = Dimos & ",1"
+            Dimos = Dimos & ",1"
+        Else : Dimos = Dimos & ",0"
         End If
 
         DimCount = ColInsNode(Page)
