@@ -394,10 +394,10 @@ Partial Public Class UserForm1
             Case 3 'Profile
                 If Check Then
                     Dim temp As Double
-                    Cfg.ColDims(ColumnType, 4) = Cfg.ColDims(ColumnType, 3)
-                    ' The web offset is half of what remains of the flange. With dim1 = 60 and
-                    ' dim5 = 20 this gives 20.
-                    temp = (Cfg.ColDims(ColumnType, 1) - Cfg.ColDims(ColumnType, 5)) / 2
+                    Cfg.ColDims(ColumnType, 4) = Cfg.ColDims(ColumnType, 5)
+                    ' The web offset is half of what remains of the flange, as CheckColumnDim
+                    ' derives it. With dim1 = 60 and dim3 = 20 this gives 20.
+                    temp = (Cfg.ColDims(ColumnType, 1) - Cfg.ColDims(ColumnType, 3)) / 2
                     Cfg.ColDims(ColumnType, 6) = temp
                     TDim4.Text = TDim5.Text : TDim6.Text = UserFormat(temp, 1)
                     TDim4.Enabled = False : TDim6.Enabled = False

@@ -5,7 +5,7 @@ Imports ArchColumns.Config
 Imports ArchColumns.Config.Drawing
 Imports ArchData.TextUtilities
 
-Imports ms = Autodesk.AutoCAD.Interop.Common
+Imports acCom = Autodesk.AutoCAD.Interop.Common
 Partial Public Class UserForm1
     Inherits System.Windows.Forms.Form
 

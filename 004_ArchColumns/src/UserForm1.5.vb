@@ -113,10 +113,10 @@ Partial Public Class UserForm1
                 End If
             Case 3
                 If symmetry Then
-                    ColDims(pagenum, 4) = ColDims(pagenum, 3)
-                    ' Dim 6 is the half of Dim 1 left over after Dim 5. For example, Dim 1 = 60
-                    ' and Dim 5 = 20 give Dim 6 = 20.
-                    myD = (ColDims(pagenum, 1) - ColDims(pagenum, 5)) / 2
+                    ColDims(pagenum, 4) = ColDims(pagenum, 5)
+                    ' Dim 6 is the half of Dim 1 left over after Dim 3, as CheckColumnDim
+                    ' derives it. For example, Dim 1 = 60 and Dim 3 = 20 give Dim 6 = 20.
+                    myD = (ColDims(pagenum, 1) - ColDims(pagenum, 3)) / 2
                     ColDims(pagenum, 6) = myD
                     TDim4.Text = TDim5.Text
                     TDim6.Text = UserFormat(myD, 1)
@@ -297,9 +297,12 @@ error_handler:
 
     Private Sub UserForm1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The arrays must be filled before UpdatePage runs, because UpdatePage reads them.
-        MultiPage1.SelectedIndex = CurrentPage
         FillTiles()
         FillColumnArrays()
+        ' Every page's tiles hold their stored dimensions, so none reads as a changed entry.
+        For p As Integer = 0 To MaxColNo
+            For i As Integer = 1 To ColTypDimNo(p) : ColDimTiles(p, i).Text = UserFormat(ColDims(p, i), 1) : Next
+        Next
         Angle.Text = TrailZero(ColAngle)
         ' Setting Checked fires RotationCheck_CheckedChanged only when the value changes.
         ' UpdatePage calls RotationFlagAction anyway, so the Angle box state always matches
@@ -309,7 +312,8 @@ error_handler:
         Else
             RotationCheck.Checked = False
         End If
-        UpdatePage()
+        ' The saved page is selected once the tiles are filled; a change of page runs UpdatePage.
+        If MultiPage1.SelectedIndex <> CurrentPage Then MultiPage1.SelectedIndex = CurrentPage Else UpdatePage()
     End Sub
 
 End Class

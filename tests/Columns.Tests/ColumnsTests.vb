@@ -246,6 +246,22 @@ Public Class ColumnsRules
         Assert.Equal("80.0,60.0,20.0,20.0,20.0,30.0,1,2,1", RegValue(Defs, "Dimensions4"))
     End Sub
 
+    ' Mirror on an asymmetric T shape takes dimension 4 from 5 and dimension 6 from 1 and 3, as
+    ' CheckColumnDim pairs them, and shows what it stores.
+    <Fact>
+    Public Sub Mirror_TShapeSetsPairs()
+        Dim folder = NewInput("1")
+        WriteColData(folder, "4", "100.0,60.0,30.0,20.0,25.0,30.0,0,1,0", "K")
+        Dim got As Object() = Nothing
+        RunDialogs(Function() Cfg.VbaColumn(New ResultBuffer()),
+            Sub(f)
+                Click(f, "Mirror")
+                got = {Cfg.ColDims(3, 4), Cfg.ColDims(3, 6), Ctl(f, "TDim4").Text, Ctl(f, "TDim6").Text}
+                Click(f, "Cancel")
+            End Sub)
+        Assert.Equal(New Object() {25.0, 35.0, "25.0", "35.0"}, got)
+    End Sub
+
     ' The label dialog edits the block rotation that label mode loads and saves; with VbaColRet 9
     ' the stored rotation is left alone.
     <Theory>
