@@ -217,6 +217,7 @@ ErrHandler:
         Buffer = LineInput(1)
         Buffer = LineInput(1)
         SlabNumber = Buffer
+        InitNumber = SlabNumber
 
         Buffer = LineInput(1)
         Buffer = LineInput(1)

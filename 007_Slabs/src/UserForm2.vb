@@ -117,7 +117,7 @@ Public Class UserForm2
         Dim Remark As String
 
         SlabNumber = Number.Text
-        Remark = CheckNumber(True)
+        Remark = CheckNumber(False)
         Comment.Text = Remark
         UpdateNumberWidth()
 

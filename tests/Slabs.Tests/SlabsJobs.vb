@@ -55,7 +55,7 @@ Public Class SlabsJobs
         Dim ret = RunDialogs(AddressOf VbaSlab,
             Sub(f)
                 shown = Ctl(f, "Letter").Text & "|" & Ctl(f, "Number").Text & "|" & Ctl(f, "Dims").Text & "|" &
-                        Ctl(f, "SType").Text & "|" & CType(Ctl(f, "TType"), CheckBox).Checked
+                        Ctl(f, "SType").Text & "|" & CType(Ctl(f, "TType"), CheckBox).Checked & "|" & Ctl(f, "Comment").Text
                 Ctl(f, "Number").Text = "7"
                 Type(f, "Dims", "22")
                 CType(Ctl(f, "OnlyHeight"), CheckBox).Checked = True
@@ -64,7 +64,7 @@ Public Class SlabsJobs
                 Click(f, "OK")
             End Sub)
         Assert.Equal(1, ret)
-        Assert.Equal("Α|2|20|2H|True|False", shown)
+        Assert.Equal("Α|2|20|2H|True||False", shown)
         Assert.False(IO.File.Exists(IO.Path.Combine(folder, "SlabEdit.txt")))
         Assert.Equal("2H", RegValue(Defs, "SlabType"))
         Assert.Equal("22", RegValue(Defs, "SlabHeight"))
