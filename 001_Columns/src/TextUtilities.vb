@@ -1,4 +1,4 @@
-Module TextUtilities
+Public Module TextUtilities
 
     Public ReadOnly Property ThisDrawing As Autodesk.AutoCAD.Interop.AcadDocument
         Get
