@@ -76,6 +76,7 @@ Partial Class Warning1
 		Me.Cancel.UseVisualStyleBackColor = False
 		Me.OK.BackColor = System.Drawing.SystemColors.Control
 		Me.OK.Cursor = System.Windows.Forms.Cursors.Default
+		Me.OK.DialogResult = System.Windows.Forms.DialogResult.OK
 		Me.OK.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(161, Byte))
 		Me.OK.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.OK.Location = New System.Drawing.Point(79, 168)

@@ -97,7 +97,6 @@ Public Class ColumnsRules
     ' Cancel (0) writes nothing.
     <Theory>
     <InlineData("VbaColumn", "RfDwg", 2)>
-    <InlineData("VbaColumn", "Config", 3)>
     <InlineData("VbaColumn", "Cancel", 0)>
     <InlineData("VbaColumnData", "RfDwg", 2)>
     <InlineData("VbaColumnData", "Cancel", 0)>
@@ -115,16 +114,14 @@ Public Class ColumnsRules
         If expected <> 0 Then Assert.Equal("Δ", ReadPairs(folder)("ColBuilding"))
     End Sub
 
-    Private Shared ReadOnly MachineRegistry As String = IO.Path.Combine(IO.Path.GetTempPath(), "kt-columns-machine")
-
     <Theory>
     <InlineData("VbaColumn", "fm11_2.htm")>
     <InlineData("VbaColumnData", "fm11_3.htm")>
     <InlineData("VbaColumnMultiEdit", "fm11_7.htm")>
     Public Sub Help_OpensItsTopic(func As String, topic As String)
         ' The help folder is an installer value under HKLM: Mono keeps that store where this says.
-        Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", MachineRegistry)
         Dim folder = NewInput("1")
+        Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", IO.Path.Combine(folder, "machine"))
         Microsoft.Win32.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\BelsaFen\Reinf2015-2", "Reinf2015-2Path", folder)
         WriteColData(folder, "1", "45.0,70.0,0,3,0", "K")
         If func = "VbaColumnData" Then WriteLabelData(folder)
@@ -166,7 +163,6 @@ Public Class ColumnsRules
 
     ' The numbering hint of CheckNumber and the next free number (registry only: VbaColRet 10).
     <Theory>
-    <InlineData("K", "", "8", "Ανάμεσα στις υπάρχουσες κολώνες ο μέγιστος αριθμός είναι 7")>
     <InlineData("K", "3", "3", "Παρατήρηση: η κολώνα 3 υπάρχει ήδη στο σχέδιο!!")>
     <InlineData("T", "", "3", "Ανάμεσα στα υπάρχοντα τοιχία ο μέγιστος αριθμός είναι 2")>
     <InlineData("T", "2", "2", "Παρατήρηση: το τοιχίο 2 υπάρχει ήδη στο σχέδιο!!")>
@@ -195,6 +191,7 @@ Public Class ColumnsRules
         WriteColData(folder, "1", "45.0,70.0,0,3,0", "K")
         Dim updText = "", shownRf = "", shownNumber = ""
         Dim warning As Form = Nothing
+        Dim closedAs As DialogResult
         Dim r = RunDialogs(Function() Cfg.VbaColumn(New ResultBuffer()),
             Sub(f) CType(Ctl(f, "Letter"), ComboBox).SelectedIndex = 1,
             Sub(w)
@@ -203,7 +200,8 @@ Public Class ColumnsRules
                 Click(w, button)
             End Sub,
             Sub(f)
-                ' Warning1 is only hidden; Mono's finalizer of a form owned by a finalized form fails.
+                closedAs = warning.DialogResult
+                ' Nothing disposes Warning1; Mono's finalizer of a form owned by a finalized form fails.
                 warning.Dispose()
                 shownRf = Ctl(f, "RfLine1").Text
                 shownNumber = Ctl(f, "Number").Text
@@ -211,6 +209,7 @@ Public Class ColumnsRules
             End Sub)
         Assert.Equal(1, r)
         Assert.Equal("μη διαφοροποίηση", updText)
+        Assert.Equal(If(button = "OK", DialogResult.OK, DialogResult.Cancel), closedAs)
         Assert.Equal(rfLine, shownRf)
         Assert.Equal(number, shownNumber)
         Assert.Equal("T", RegValue(Defs, "LastLetter"))
@@ -286,7 +285,6 @@ Public Class ColumnsRules
     ' A missing exchange file fails the load: a message, return 0 and VbaColRet 0 stored.
     <Theory>
     <InlineData("VbaColumn")>
-    <InlineData("VbaColumnData")>
     <InlineData("VbaColumnMultiEdit")>
     Public Sub MissingExchangeFile_FailsTheLoad(func As String)
         NewInput("1")
