@@ -13,7 +13,11 @@ Public Class StirrupForm
     Private Sub OK_Click(sender As System.Object, e As System.EventArgs) Handles OK.Click
         Cfg.WriteReinf = True
         Cfg.StirPyknFlag = True
-        Cfg.SaveDefaultValues(1, True)
+        If Cfg.DrawBeam = True Then
+            Cfg.SaveDefaultValues(1, True)
+        Else
+            Cfg.SaveDefaultValues(1, False)
+        End If
         Cfg.Result = 1
         Cfg.VbRet = vbOK
         Me.Close()

@@ -219,7 +219,6 @@ Public Class UserForm1
     Dim newValue As String = Dim1.Text
     If Val(newValue) <> BeamWidth Then
       e.Cancel = CheckBeamDim(newValue, 1)
-      e.Cancel = False
     End If
     If e.Cancel Then
       With Dim1
@@ -242,7 +241,6 @@ Public Class UserForm1
     Dim newValue As String = Dim2.Text
     If Val(newValue) <> BeamHeight Then
       e.Cancel = CheckBeamDim(newValue, 1)
-      e.Cancel = False
     End If
     If e.Cancel Then
       With Dim2

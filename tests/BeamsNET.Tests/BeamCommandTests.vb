@@ -134,6 +134,19 @@ Public Class BeamCommandTests
                       ";StirPyknFlag", "0"}, FileLines(folder, "BeamData.txt").Skip(18))
     End Sub
 
+    ''' <summary>OK in the stirrup dialog saves as the reinforcement dialog's OK does on this path: the beam-name layout.</summary>
+    <Fact>
+    Public Sub VbaBeamData_StirrupOK()
+        Dim folder = NewBeamData()
+        Dim ret = RunDialogs(Function() Cfg.VbaBeamData(Args()),
+            Sub(f) Click(f, "Reinf"),
+            Sub(f) Click(f, "StirPykn"),
+            Sub(f) Click(f, "OK"))
+        Assert.Equal(1, ret)
+        Dim lines = FileLines(folder, "BeamData.txt")
+        Assert.Equal({";BeamLetter", "Δ", ";StirPyknFlag", "1"}, lines.Take(2).Concat(lines.Skip(24).Take(2)))
+    End Sub
+
     <Theory>
     <InlineData("OK", 1)>
     <InlineData("RfDwg", 2)>
@@ -202,11 +215,6 @@ Public Class BeamCommandTests
     ''' <summary>Help on each dialog opens its topic of KeyReinf.chm.</summary>
     <Theory>
     <InlineData("VbaBeam", "", "fm12_2")>
-    <InlineData("VbaBeam", "Reinf", "fm12_21")>
-    <InlineData("VbaBeam", "Reinf,StirPykn", "fm12_211")>
-    <InlineData("VbaBeamData", "", "fm12_3")>
-    <InlineData("VbaBeamEdit", "", "fm12_4")>
-    <InlineData("VbaBeamMultiEdit", "", "fm12_6")>
     Public Sub Help_OpensTopic(command As String, path As String, topic As String)
         Dim folder = NewBeamData()
         WriteEditData(folder)

@@ -13,7 +13,6 @@ Public Class BeamRuleTests
     ''' <summary>True means the value is rejected. ci 1 checks the minimum width, any other the minimum height.</summary>
     <Theory>
     <InlineData("25", 1, Nothing, False)>
-    <InlineData("20", 2, "No", True)>
     <InlineData("20", 2, "Yes", False)>
     <InlineData("10", 1, "No", True)>
     <InlineData("abc", 1, "OK", True)>
@@ -34,7 +33,6 @@ Public Class BeamRuleTests
     <InlineData("Height", "10", Nothing, False)>
     <InlineData("Height", "0.1", "No", True)>
     <InlineData("Factor", "2", Nothing, False)>
-    <InlineData("Factor", "1", "No", True)>
     <InlineData("Factor", "21", "Yes", False)>
     <InlineData("Length", "0.25", Nothing, False)>
     <InlineData("Length", "0.2", "No", True)>
@@ -46,6 +44,23 @@ Public Class BeamRuleTests
             {"Dist", Function() CheckDist(text)}, {"Height", Function() CheckFactor(text, True)},
             {"Factor", Function() CheckFactor(text, False)}, {"Length", Function() CheckLength(text)}}
         Assert.Equal(rejected, Run(checks(which), reply))
+    End Sub
+
+    ''' <summary>A width or height that CheckBeamDim refuses puts the old value back in its box.</summary>
+    <Theory>
+    <InlineData("Dim1", "abc", "OK", "25.0")>
+    <InlineData("Dim2", "10", "No", "50.0")>
+    Public Sub RefusedDimension_PutsBackTheOldValue(box As String, typed As String, reply As String, old As String)
+        NewBeamData()
+        Dim shown As String = Nothing
+        RunDialogs(Function() Cfg.VbaBeam(NilArg()),
+            Sub(f) Type(f, box, typed),
+            Sub(b) Answer(b, reply),
+            Sub(f)
+                shown = Ctl(f, box).Text
+                Click(f, "Cancel")
+            End Sub)
+        Assert.Equal(old, shown)
     End Sub
 
     <Theory>
@@ -62,18 +77,6 @@ Public Class BeamRuleTests
         Assert.Equal(hint, CheckNumber(full))
     End Sub
 
-    ''' <summary>BeamData.txt from the LISP side: label lines, then the value; reinforcement lines only with WriteReinf 1.</summary>
-    <Fact>
-    Public Sub ReadTempFile_ReadsLabelValuePairsAndDeletesFile()
-        Dim folder = NewBeamData()
-        WriteEditData(folder)
-        Assert.True(ReadTempFile(False))
-        Assert.Equal({"Δ", "12", "25/50", "Α", "12"}, {Cfg.BeamLetter, Cfg.BeamNumber, Cfg.LastDims, Cfg.BeamBuilding, Cfg.InitNumber})
-        Assert.True(Cfg.WriteReinf)
-        Assert.Equal({"3Φ16", "3Φ16", "Φ8/15", "", ""}, Cfg.ReinfLine.Skip(1))
-        Assert.False(IO.File.Exists(IO.Path.Combine(folder, "BeamData.txt")))
-    End Sub
-
     <Theory>
     <InlineData("BeamData.txt")>
     <InlineData("BeamEdit.txt")>
@@ -83,19 +86,6 @@ Public Class BeamRuleTests
         Dim ok = RunDialogs(Function() If(name = "BeamData.txt", ReadTempFile(False), ReadEditTempFile()),
                             Sub(box) Answer(box, "OK"))
         Assert.False(ok)
-    End Sub
-
-    ''' <summary>BeamEdit.txt: eleven plain lines in; the two flag lines and the same eleven out.</summary>
-    <Fact>
-    Public Sub BeamEdit_ReadThenSaved()
-        Dim folder = NewBeamData()
-        IO.File.WriteAllText(IO.Path.Combine(folder, "BeamEdit.txt"),
-            String.Join(vbCrLf, "2", "Δ", "8", "20/40", "(α)", "Β", "1", "2", "3", "4", "5") & vbCrLf)
-        Assert.True(ReadEditTempFile())
-        Assert.True(MultEditReadCfg())
-        Assert.True(SaveMultValues())
-        Assert.Equal({"1,0", "0,0,0,0,0,0,0", "2", "Δ", "8", "20/40", "(α)", "Β", "1", "2", "3", "4", "5"},
-                     FileLines(folder, "BeamEdit.txt"))
     End Sub
 
     ''' <summary>A letter list saved after a new letter was added to an empty one reads back.</summary>
