@@ -4,7 +4,7 @@
 Public Class Form4
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Label1 As New Label With {.Name = "Label1", .Location = New Point(12, 12), .Size = New Size(420, 96),
+    Friend WithEvents Label1 As New Label With {.Name = "Label1", .Location = New Point(12, 12), .AutoSize = True,
         .Text = "Στα κείμενα των μηκών μιας ράβδου μπορείτε να γράψετε μαθηματικές παραστάσεις" & vbCrLf &
                 "(πχ. 250+2*15). Το πρόγραμμα υπολογίζει την τιμή τους και τη γράφει στη ράβδο." & vbCrLf & vbCrLf &
                 "Οι επιλογές της σελίδας ορίζουν αν θα χρησιμοποιούνται, αν θα γίνεται ερώτηση" & vbCrLf &
@@ -15,6 +15,7 @@ Public Class Form4
         Name = "Form4"
         Text = "Μαθηματικές παραστάσεις"
         ClientSize = New Size(444, 152)
+        AutoSize = True
         FormBorderStyle = FormBorderStyle.FixedDialog
         MaximizeBox = False
         MinimizeBox = False

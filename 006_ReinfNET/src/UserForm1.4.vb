@@ -104,16 +104,44 @@ Partial Public Class UserForm1
     End Sub
 
     ''' <summary>
-    ''' After a Yes every page gets its default values. The lists are emptied first, because the
-    ''' FillPage routines add their items again.
+    ''' As Form1's Reset: UserForm3 offers the active page or all pages, and only those get their
+    ''' default values. Their lists are emptied first, because the FillPage routines add their items
+    ''' again.
     ''' </summary>
     Private Sub ResetButton_Click(sender As Object, e As EventArgs) Handles ResetButton.Click
-        If MsgBox("Να γίνει επαναφορά των αρχικών τιμών σε όλες τις σελίδες;", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Επαναφορά") <> MsgBoxResult.Yes Then Exit Sub
-        For Each Box As ComboBox In New ComboBox() {RfTxtPosition, RfNameOrientation, SlenOrientation, SlenDir, UnitsSlen, UnitsTotl, dec_m, dec_cm, dec_mm, UnitsPresetMethod, DclPrec, HiddenOptions, HiddenUpList, HiddenInList}
-            Box.Items.Clear()
+        Dim DefTabNum As Integer = MultiPage1.SelectedIndex ' Finds the active tab
+        Dim PageLists()() As ComboBox = {New ComboBox() {}, New ComboBox() {RfTxtPosition, RfNameOrientation, SlenOrientation, SlenDir},
+            New ComboBox() {UnitsSlen, UnitsTotl, dec_m, dec_cm, dec_mm, UnitsPresetMethod, DclPrec},
+            New ComboBox() {HiddenOptions, HiddenUpList, HiddenInList}}
+
+        Autodesk.AutoCAD.ApplicationServices.Application.ShowModalDialog(New UserForm3)
+        If DiaStat <> 1 Then Exit Sub
+        For Page As Integer = 0 To UBound(PageLists)
+            If DefResetOption <> "1" Or Page = DefTabNum Then
+                For Each Box As ComboBox In PageLists(Page)
+                    Box.Items.Clear()
+                Next
+            End If
         Next
-        ReadDefaultValues(PageBits)
-        FillAllPages()
+        If DefResetOption = "1" Then
+            ' Reset to default values only the active page
+            ReadDefaultValues(2 ^ DefTabNum)
+            Select Case DefTabNum
+                Case 0
+                    FillPage1()
+                Case 1
+                    FillPage2()
+                Case 2
+                    FillPage3()
+                Case 3
+                    FillPage4()
+                Case 4
+                    FillPage5()
+            End Select
+        Else
+            ReadDefaultValues(PageBits)
+            FillAllPages()
+        End If
     End Sub
 
 End Class

@@ -70,8 +70,8 @@ Public Class ReinfTests
                 Click(d, "XnumUpd2")
                 Click(d, "OK")
             End Sub,
-            Sub(d) Click(d, "OK"),
-            Sub(d) Click(d, "OK"))
+            AddressOf ReadAllOfIt,
+            AddressOf ReadAllOfIt)
         Assert.Equal(0, ret)
         Assert.Equal("2", Reg(GenReinf, "RfBarDwgUpdate"))
         Assert.Equal("1,1,2", Reg(GenReinf, "RfBarPasteFlags"))
@@ -79,6 +79,16 @@ Public Class ReinfTests
         Assert.Equal("1,7", Reg(GenReinf, "RfReactUpdateFlags"))
         Assert.Equal("29,1", Reg(GenReinf, "XnumUpdateTypes"))
         Assert.Equal("4", Reg(DefGenReinf, "DefPage"))
+    End Sub
+
+    ''' <summary>An information dialog (Form4, Form7) shows its whole text above its OK button.</summary>
+    Private Shared Sub ReadAllOfIt(d As Form)
+        Dim text = Ctl(d, "Label1")
+        Using g = text.CreateGraphics()
+            Dim needed = g.MeasureString(text.Text, text.Font, text.Width)
+            Assert.True(needed.Height <= text.Height AndAlso text.Bottom <= Ctl(d, "OK").Top AndAlso text.Right <= d.ClientSize.Width, d.Name & " cuts its text")
+        End Using
+        Click(d, "OK")
     End Sub
 
     <Fact>
@@ -261,22 +271,28 @@ Public Class ReinfTests
         Assert.Equal(restored, shown)
     End Sub
 
-    <Fact>
-    Public Sub GeneralReset_AsksThenLoadsTheDefaults()
+    <Theory>
+    <InlineData(False, "Χ")>
+    <InlineData(True, "α")>
+    Public Sub GeneralReset_ResetsTheActivePageOrAll(allPages As Boolean, text1 As String)
         NewInput("reinf-general")
         SetReg(ReinfData, "StandardText1", "Χ")
         SetReg(ReinfData, "RfBarSlenDir", "0")
         Dim items = 0
         RunDialogs(Function() Start("general"),
             Sub(f)
+                CType(Ctl(f, "MultiPage1"), TabControl).SelectedIndex = 1
                 Click(f, "ResetButton")
                 items = Combo(f, "SlenDir").Items.Count
                 Click(f, "OK")
             End Sub,
-            Sub(box) Answer(box, "Yes"))
+            Sub(d)
+                If allPages Then Click(d, "AllPages")
+                Click(d, "OK")
+            End Sub)
         Assert.Equal(4, items)
-        Assert.Equal("α", Reg(ReinfData, "StandardText1"))
         Assert.Equal("3", Reg(ReinfData, "RfBarSlenDir"))
+        Assert.Equal(text1, Reg(ReinfData, "StandardText1"))
     End Sub
 
     <Theory>
