@@ -14,18 +14,18 @@ Public Class Form1
             txt = Str(SlaType.AxLength) & Str(SlaType.Blen) & Str(SlaType.BmLength) & Str(SlaType.Bheight) & Str(SlaType.FilRad)
             Cfg.RegData(29) = txt
         End If
-        ' The registry is written before the values are sent, and VbRet is set before Close.
+        ' The registry is written before the values are sent, and VbRet is set before the form closes.
         ' Cancel only sets VbRet to 0; RegData items changed by the handlers stay changed in
         ' memory, and only OK calls UpdateRegistry.
         Call Definitions.UpdateRegistry()
         Call Definitions.SendAutolispValues()
         Cfg.VbRet = vbOK
-        Close()
+        DialogResult = DialogResult.OK
     End Sub
 
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
         Cfg.VbRet = 0
-        Close()
+        DialogResult = DialogResult.Cancel
     End Sub
 
     ''' <summary>
@@ -715,6 +715,7 @@ Public Class Form1
     Private Sub PlOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlOptions.Click
         Dim FirstOne As New Form3c
         FirstOne.ShowDialog()
+        Call UpdateSlab(Cfg.RegData(10))
     End Sub
 
     Private Sub Dims_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Dims.CheckedChanged

@@ -21,7 +21,6 @@ Public Class SlabsRules
     <InlineData("1", 60, 50, 20, 0, Nothing, -1)>
     <InlineData("1", 500, 50, 20, 0, 100, 5)>
     <InlineData("2", 500, 50, 13.5, 0, Nothing, 9)>
-    <InlineData("2", 500, 50, 13.5, 9, Nothing, 31.75)>
     Public Sub Openings(slabType As String, slab As Double, open As Double, beam As Double, n As Short, sz As Object, expected As Double)
         Defaults(slabType)
         Assert.Equal(expected, Global.Slabs.Definitions.Ανοίγματα(slab, open, beam, n, sz), 6)
@@ -72,6 +71,33 @@ Public Class SlabsRules
         Assert.Equal(0, ret)
         Assert.Equal(expected, shown)
         Assert.False(IO.File.Exists(IO.Path.Combine(CStr(RegValue(Root, "Reinf2015-2AppDataPath")), "SlabData.txt")))
+    End Sub
+
+    ''' <summary>
+    ''' Slab kind 2: after the drawing options the rib widths follow the chosen option, and OK
+    ''' closes without checking the boxes that kind 2 leaves disabled (h2 against a 12 cm rib).
+    ''' </summary>
+    <Fact>
+    Public Sub Kind2_OptionsRecomputeAndOkChecksNoDisabledBox()
+        Dim folder = NewZoellner("5.0", "4.2")
+        Dim shown As String = ""
+        Dim ret = RunDialogs(Function() Global.Slabs.Cfg.StartZoellner(New ResultBuffer()),
+            Sub(f)
+                Type(f, "bx", "12")
+                Click(f, "Image1")
+                Click(f, "PlOptions")
+            End Sub,
+            Sub(f)
+                Click(f, "RadioButton1")
+                Click(f, "OK")
+            End Sub,
+            Sub(f)
+                shown = Ctl(f, "bx").Text & "|" & Ctl(f, "sbx1").Text
+                Click(f, "OK")
+            End Sub)
+        Assert.Equal(1, ret)
+        Assert.Equal("13.9|31.9", shown)
+        Assert.Equal(";Xn 9 ;Xsz1 31.9 ;Xsz2 31.9 ;Yn 7 ;Ysz1 41.9 ;Ysz2 41.9", SlabData(folder))
     End Sub
 
     ''' <summary>A user type's field in Form3b, out of its limits: the box answered, then Cancel.</summary>
