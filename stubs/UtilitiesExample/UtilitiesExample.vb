@@ -14,7 +14,7 @@ Module UtilitiesExample
         caller.SetApartmentState(Threading.ApartmentState.STA)
         caller.Start()
         caller.Join()
-        Console.WriteLine(result)
+        Console.WriteLine(result.ToString())
         Return 0
     End Function
 End Module

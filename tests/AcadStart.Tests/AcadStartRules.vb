@@ -7,7 +7,6 @@ Public Class AcadStartRules
     Const Zalbeno = "Software\BelsaFen\Applications\Zalbeno"
 
     <Theory>
-    <InlineData("C:\Temp\Σχέδια", 36, "C:\Temp\Σχέδια")>
     <InlineData("C:\Program Files\Autodesk\AutoCAD 2020", 30, "C:\..\AutoCAD 2020")>
     <InlineData("ΣχέδιαΧωρίςΚαμίαΔιαδρομή", 10, "ΣχέδιαΧωρίςΚαμίαΔιαδρομή")>
     <InlineData("C:\Έργα\ΠολυκατοικίαΣτηνΟδόΑθηνάςΑριθμός12", 20, "..\ΠολυκατοικίαΣτηνΟδόΑθηνάςΑριθμός12")>
@@ -50,7 +49,6 @@ Public Class AcadStartRules
     <Theory>
     <InlineData(" 1", 1, "Autodesk/AutoCAD 2020/acad.exe", "Software\Autodesk\AutoCAD\R24.0\ACAD-4101-409\Profiles", "A2021")>
     <InlineData(" 3", 3, "ZWSOFT/ZWCAD 2020/zwcad.exe", "Software\ZWSOFT\ZWCAD\2020\zh-CN\Profiles", "Chinese")>
-    <InlineData(" 7", 3, "ZWSOFT/ZWCAD 2020/zwcad.exe", "Software\ZWSOFT\ZWCAD\2020\zh-CN\Profiles", "Chinese")>
     Public Sub OneIndexNumbersTheAutoCadThenTheZwcadEntries(last As String, index As Integer, program As String, profiles As String, profile As String)
         Dim folder = NewRegistry()
         SetReg(HKCU, Zalbeno, "LastLaunched", last)

@@ -13,7 +13,7 @@ Public Module TestSupport
         For Each key In {"Software\BelsaFen", "Software\CadSystems", "Software\Autodesk", "Software\ZWSOFT"}
             Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(key, False)
         Next
-        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "kt-" & Guid.NewGuid().ToString("N"))
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "test-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(folder)
         Environment.SetEnvironmentVariable("STUB_RECORD", IO.Path.Combine(folder, "stub-calls.txt"))
         Return folder
