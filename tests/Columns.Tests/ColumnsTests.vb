@@ -201,8 +201,6 @@ Public Class ColumnsRules
             End Sub,
             Sub(f)
                 closedAs = warning.DialogResult
-                ' Nothing disposes Warning1; Mono's finalizer of a form owned by a finalized form fails.
-                warning.Dispose()
                 shownRf = Ctl(f, "RfLine1").Text
                 shownNumber = Ctl(f, "Number").Text
                 Click(f, "OK")
