@@ -42,15 +42,16 @@ Public Module TextUtilities
                         NoLastDot = True    'end of catalogue
                         If ExeText = "" Then      'meaning that the end of the string is Char1
                         Else                                             'the end of the string is not Char1. the current value of ExeText is the last desired
-                            ReDim Preserve SubStr(UBound(SubStr) + 1)
+                            If Code > 0 Then ReDim Preserve SubStr(UBound(SubStr) + 1)
                             SubStr(UBound(SubStr)) = ExeText
                             ExeText = Mid(ExeText, Pc + 1)
                         End If
                     Case 1    'and-txt inside
                         ExeText = Mid(ExeText, 2)
+                        If Code = 0 Then Code = -1
                     Case Else
-                        ' On the first pass, the whole Text stored at index 0 is discarded before
-                        ' the first piece is written.
+                        ' Before the first piece is written, the whole Text stored at index 0 is
+                        ' discarded.
                         If Code = 0 Then    'the 1st Char1 position is >1
                             ReDim SubStr(0)
                         Else
@@ -126,7 +127,7 @@ Public Module TextUtilities
         LastZero = False
 
         While LastZero = False
-            If Right(StrNum, 1) = "0" Then
+            If Right(StrNum, 1) = "0" AndAlso (InStr(StrNum, ",") > 0 OrElse InStr(StrNum, ".") > 0) Then
                 StrNum = Left(StrNum, Len(StrNum) - 1)
             Else
                 LastZero = True
