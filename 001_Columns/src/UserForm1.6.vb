@@ -92,9 +92,9 @@ Partial Public Class UserForm1
         Dim HelpPath As String, Ret As Long
         Dim keyName As String, subKeyName As String
         Dim path As String, found As Boolean
-        ' HelpFileHwnd keeps the value returned by Shell. While it is 0 the help file is launched,
-        ' and after that the existing window is activated.
-        If Cfg.HelpFileHwnd = 0 Then    ' do this once.
+        ' HelpFileHwnd keeps the value returned by Shell. While it is 0, or its viewer has been
+        ' closed, the help file is launched; otherwise the existing window is activated.
+        If Cfg.HelpFileHwnd = 0 OrElse Not HelpViewerRunning(Cfg.HelpFileHwnd) Then
             Dim keyVers As String = GetKeyVersion()
             subKeyName = "HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\BelsaFen\" & keyVers
             keyName = keyVers & "Path"
