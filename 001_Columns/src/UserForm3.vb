@@ -162,7 +162,7 @@ Public Class UserForm3
     Private Sub Help_Click(sender As Object, e As EventArgs) Handles Help.Click
         ' Shell returns a process ID, which is cached so later clicks bring that process
         ' forward with AppActivate instead of starting another viewer.
-        If Cfg.HelpFileHwnd = 0 Then
+        If Cfg.HelpFileHwnd = 0 OrElse Not HelpViewerRunning(Cfg.HelpFileHwnd) Then
             Dim HelpFileHwnd As Long = 0
             Dim Path As String = ""
             Dim RegFlag As Boolean = False
