@@ -39,7 +39,7 @@ Partial Friend Class Warning1
 
 		' Shell returns a process ID; once stored, later clicks activate that process instead of
 		' starting another viewer.
-		If HelpFileHwnd = 0 Then
+		If HelpFileHwnd = 0 OrElse Not HelpViewerRunning(HelpFileHwnd) Then
 
 			'Get AutoCAD registry Path
 			rKey = RegistryUtilities.GetKeyVersion()
