@@ -145,7 +145,7 @@ Module Module2
                     'this is to just use the Left function to strip off the NULL and all characters to
                     'the right of it.
 
-                    vValue = Left(sValue, lDataBufSize - 1)
+                    vValue = Left(sValue, InStr(sValue & vbNullChar, vbNullChar) - 1)
 
                 Else
                     vValue = Nothing
@@ -236,6 +236,10 @@ L1:
         If (lResult <> ERROR_NONE And defValue <> "") Then
             'if the specified key does not exists, then create it and set the specified
             'default value
+            If RegKey >= 0 Then
+                lResult = RegCloseKey(RegKey)
+                RegKey = -1
+            End If
             lResult = RegCreateKeyEx(hkey, Path, 0, REG_SZ, _
                             REG_OPTION_NON_VOLATILE, KEY_ALL_ACCESS, 0, RegKey, 0)
             If (lResult = ERROR_NONE) Then
@@ -295,6 +299,10 @@ L1:
 
             'if the specified key does not exists, then create it and set the specified
             'Value
+            If RegKey >= 0 Then
+                lResult = RegCloseKey(RegKey)
+                RegKey = -1
+            End If
             lResult = RegCreateKeyEx(hkey, Path, 0, REG_SZ, _
                             REG_OPTION_NON_VOLATILE, KEY_ALL_ACCESS, 0, RegKey, 0)
             If (lResult = ERROR_NONE) Then
