@@ -240,7 +240,7 @@ Module Utilities
         ' When there is at most one entry, index 0 is selected and the list is locked, because
         ' there is nothing to choose.
         If Form1.Combo1.Items.Count < 2 Then
-            Form1.Combo1.SelectedIndex = 0
+            If Form1.Combo1.Items.Count > 0 Then Form1.Combo1.SelectedIndex = 0
             ' Disable Combo1 control if no more than one AutoCAD version installed 
             Form1.Combo1.Enabled = False
         Else
@@ -361,6 +361,8 @@ Module Utilities
             End If
         End If
 
+        GetAcadProfiles = ErrComment
+        Exit Function
 error1:
         MsgBox("Error:" & Str(Err.Number), vbOKOnly + vbCritical, "Application Terminated")
         End
@@ -412,6 +414,8 @@ error1:
             End If
         End If
 
+        GetZcadProfiles = ErrComment
+        Exit Function
 error1:
         MsgBox("Error:" & Str(Err.Number), vbOKOnly + vbCritical, "Application Terminated")
         End
