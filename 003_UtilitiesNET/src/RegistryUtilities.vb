@@ -10,7 +10,7 @@ Module RegistryUtilities
         Try
             RootDir = VB_FindFile("KeyStartZ.cfg")
             ' Read Setup File
-            Dim MyinputFile As StreamReader = New StreamReader(RootDir)
+            Using MyinputFile As StreamReader = New StreamReader(RootDir)
             ' Version
             Version = MyinputFile.ReadLine
             Pos = InStr(Version, ":")
@@ -25,6 +25,7 @@ Module RegistryUtilities
             Units = Units.Substring(Pos + 1)
             ' Close stream
             MyinputFile.Close()
+            End Using
             ' Normal return
             Get_KeyStartCfg = True
         Catch e As Exception
@@ -45,7 +46,7 @@ Module RegistryUtilities
         ' Read Setup File
         Try
             RootDir = VB_FindFile("KeyStartZ.cfg")
-            Dim MyinputFile As System.IO.StreamReader = New System.IO.StreamReader(RootDir)
+            Using MyinputFile As System.IO.StreamReader = New System.IO.StreamReader(RootDir)
             '   Version
             Version = MyinputFile.ReadLine
             Pos = InStr(Version, ":")
@@ -60,6 +61,7 @@ Module RegistryUtilities
             Units = Units.Substring(Pos + 1)
             ' Close stream
             MyinputFile.Close()
+            End Using
             ' Get App
             Get_KeyCurrentApp = "Reinf" & Version
             If Units <> "m" Then Get_KeyCurrentApp = Get_KeyCurrentApp + "mm"
