@@ -28,14 +28,14 @@ Public Module TextUtilities
                 If Pos = 0 Then
                     Done = True
                     If (S <> "") Then
-                        ReDim Preserve List(UBound(List) + 1)
+                        ReDim Preserve List(If(List Is Nothing, 0, UBound(List) + 1))
                         List(UBound(List)) = S
                         S = Mid(S, Pos + 1)
                     End If
                 ElseIf (Pos = 1) Then
                     S = Mid(S, 2)
                 Else
-                    If (i = 0) Then
+                    If (List Is Nothing) Then
                         ReDim List(0)
                     Else
                         ReDim Preserve List(UBound(List) + 1)
