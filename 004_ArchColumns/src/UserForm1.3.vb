@@ -126,7 +126,7 @@ Partial Public Class UserForm1
         End If
         e.Cancel = False
         ' Unlike the dimension boxes, the angle is stored and reformatted even when unchanged.
-        ColAngle = Val(S)
+        ColAngle = Atof(S)
         Angle.Text = TrailZero((ColAngle))
     End Sub
 
