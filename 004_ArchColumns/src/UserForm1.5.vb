@@ -41,7 +41,7 @@ Partial Public Class UserForm1
         Dim packagepath As String
         ' HelpFileHwnd holds the process ID that Shell returned. Zero means no viewer has been
         ' started yet.
-        If HelpFileHwnd = 0 Then
+        If HelpFileHwnd = 0 OrElse Not HelpViewerRunning(HelpFileHwnd) Then
             vkey = GetKeyVersion()
             k1Val = "HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\BelsaFen\" & vkey
             packagepath = vkey & "Path"
@@ -59,7 +59,7 @@ Partial Public Class UserForm1
                 ' HelpFileHwnd stays 0.
                 On Error Resume Next
                 Err.Clear()
-                RetVal = Shell("Hh.exe " & helpfile, vbNormalFocus)
+                RetVal = Shell("Hh.exe """ & helpfile & """", vbNormalFocus)
                 If Not Err.Number = 0 Then
                     MsgBox("Error: cannot open Help File (ArchHelp.chm)!", vbCritical)
                 Else
