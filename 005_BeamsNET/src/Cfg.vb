@@ -198,6 +198,7 @@ Public Module Cfg
         Exit Function
 Error_Handler:
         MsgBox("File Reading error: " & Str(Err.Number), MsgBoxStyle.Critical)
+        FileClose(1)
         ReadTempFile = False
     End Function
     ' -------------------------------------------------------------------------------
@@ -1182,6 +1183,7 @@ Error_Handler:
         End If
 
         FileClose(1)
+        FRegFlag = True
         SaveDefaultValues = FRegFlag
         Exit Function
 Error_Handler:
