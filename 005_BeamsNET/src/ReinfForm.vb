@@ -47,7 +47,7 @@ Public Class ReinfForm
     End Sub
 
     ''' <summary>
-    ''' Starts the help viewer once; later clicks only bring it forward.
+    ''' Starts the help viewer when it is not running; otherwise brings it forward.
     ''' </summary>
     Private Sub Help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Help.Click
         Dim KeyBase As String, KeyPath As String, ValueName As String
@@ -56,6 +56,9 @@ Public Class ReinfForm
         Dim Atutor As String
         Dim OK As Boolean
 
+        If Cfg.HelpFileHwnd <> 0 AndAlso Not HelpViewerRunning(Cfg.HelpFileHwnd) Then
+            Cfg.HelpFileHwnd = 0
+        End If
         If (Cfg.HelpFileHwnd = 0) Then
             Atutor = RegistryUtilities.GetKeyVersion()     ' extract version
             KeyBase = "HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\BelsaFen\\"
