@@ -33,7 +33,7 @@ Public Class UserForm2
         Dim VersionPath As Boolean
         ' Zero means no help viewer was started in this session; otherwise the existing one is
         ' brought forward instead of starting another.
-        If Cfg.HelpFileHwnd = 0 Then
+        If Cfg.HelpFileHwnd = 0 OrElse Not HelpViewerRunning(Cfg.HelpFileHwnd) Then
             VersionShort = GetKeyVersion() 'έκδοση ProgeCAD ΓΙΑ ΠΑΡΑΜΕΤΡΟΥΣ
             KeyPath = "HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\BelsaFen\\" & VersionShort
             K = VersionShort & "Path"
@@ -48,7 +48,7 @@ Public Class UserForm2
                 ' message is shown instead.
                 On Error Resume Next ' Ignore Errors.
                 Err.Clear() 'Freak BugFix
-                ShellRet = Shell("Hh.exe " & RegEntry, vbNormalFocus, False, -1)
+                ShellRet = Shell("Hh.exe """ & RegEntry & """", vbNormalFocus, False, -1)
                 If Err.Number Then
                     MsgBox("Error: cannot open Help File (KeyReinf.chm)!", vbCritical)
                 Else
@@ -147,7 +147,7 @@ Public Class UserForm2
             End With
         Else
             e.Cancel = False
-            Cfg.Rotation = Val(a)
+            Cfg.Rotation = Atof(a)
             Angle.Text = TrailZero(Cfg.Rotation)
         End If
     End Sub
