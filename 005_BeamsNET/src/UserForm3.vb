@@ -25,7 +25,7 @@ Public Class UserForm3
 		Dim hv As Long, ShellExecuteExist As Boolean
 
 		'===================================
-		If HelpFileHwnd = 0 Then
+		If HelpFileHwnd = 0 OrElse Not HelpViewerRunning(HelpFileHwnd) Then
 
 			strSubkey = "HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\BelsaFen\" + GetKeyVersion()
 
@@ -53,7 +53,7 @@ Public Class UserForm3
 				' Shell failures are caught through Err.Number rather than raised.
 				On Error Resume Next
 				Err.Clear()
-				hv = Shell("Hh.exe " & helpFile, AppWinStyle.NormalFocus, False, -1)
+				hv = Shell("Hh.exe """ & helpFile & """", AppWinStyle.NormalFocus, False, -1)
 				If Err.Number <> 0 Then
 					MsgBox("Error: cannot open Help File (KeyReinf.chm)!", MsgBoxStyle.Critical)
 				Else
