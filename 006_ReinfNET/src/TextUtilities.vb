@@ -49,13 +49,19 @@ Public Module TextUtilities
                 If i = 0 Then
                     intended = True
                     If RemainderText <> "" Then
-                        ReDim Preserve ReturnText(UBound(ReturnText) + 1)
+                        If j = 0 Then
+                            ReDim ReturnText(0)
+                        Else
+                            ReDim Preserve ReturnText(UBound(ReturnText) + 1)
+                        End If
                         ReturnText(UBound(ReturnText)) = RemainderText
                         RemainderText = Mid(RemainderText, i + 1)
                     End If
                 ElseIf i = 1 Then
                     'Characters arranged End-To-End: Eliminate first character of Text and loop
                     RemainderText = Mid(RemainderText, 2)
+                    ' No piece is stored on this pass, so it is not counted
+                    j = j - 1
                 Else
                     ' On the first piece the whole-Text placeholder at index 0 is replaced; later
                     ' pieces are appended after it.
@@ -79,11 +85,11 @@ Public Module TextUtilities
         Dim i As Integer
         Dim tempstring As String
         tempstring = ""
-        ' Joins with a comma between items and none after the last, so {"a","b"} gives "a,b"; an
+        ' Joins with Symbol between items and none after the last, so {"a","b"} with "," gives "a,b"; an
         ' empty array gives "".
         For i = LBound(Slist) To UBound(Slist)
             tempstring = tempstring + Slist(i)
-            If i < UBound(Slist) Then tempstring = tempstring + ","
+            If i < UBound(Slist) Then tempstring = tempstring + Symbol
         Next i
         Create_substring = tempstring
     End Function
@@ -279,9 +285,9 @@ Public Module TextUtilities
         If IsNumeric(Text) = False Then
             MsgBox("Πρέπει να δώσετε έναν αριθμό!", MsgBoxStyle.Critical, "Λάθος!")
         Else
-            ' Val reads a dot as the decimal separator and stops at a comma, so "12,5" is checked
-            ' as 12.
-            cLength = Val(Text)
+            ' Atof reads either a dot or a comma as the decimal separator, so "12,5" is checked
+            ' as 12.5.
+            cLength = Atof(Text)
             ' Checks if the Number is greater than 0
             If cLength > 0 Then
                 'Checks if number is out of bounds ;
