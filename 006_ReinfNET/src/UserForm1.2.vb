@@ -102,6 +102,7 @@ Partial Public Class UserForm1
 
             MsgBox(MsgText, MsgBoxStyle.Critical)
 
+            e.Cancel = True
             MultOperator.Text = OldString
 
             With MultOperator
