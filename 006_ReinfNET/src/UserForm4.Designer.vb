@@ -94,7 +94,7 @@ Partial Class UserForm4
         Me.AcceptButton = Me.OkButton
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.CancelButton = Me.CancelButton
+        MyBase.CancelButton = Me.CancelButton
         Me.ClientSize = New System.Drawing.Size(511, 227)
         Me.Controls.Add(Me.ACI_flag3)
         Me.Controls.Add(Me.ACI_flag2)
