@@ -88,14 +88,14 @@ Public Module Cfg
         On Error Resume Next
         ' Error 55 is "file already open". File number 1 is closed and the open is tried once
         ' more; any other error ends the read.
-        FileOpen(FreeFile(), SlabFileName, OpenMode.Input, OpenAccess.Read)
+        FileOpen(1, SlabFileName, OpenMode.Input, OpenAccess.Read)
         If Err.Number <> 0 Then
             If Err.Number = 55 Then
                 FileClose(1)
                 Err.Clear()
                 ' Just try again
                 On Error Resume Next
-                FileOpen(FreeFile(), SlabFileName, OpenMode.Input, OpenAccess.Read)
+                FileOpen(1, SlabFileName, OpenMode.Input, OpenAccess.Read)
                 If Err.Number <> 0 Then
                     MsgBox("File Opening error: " & Str(Err.Number), vbCritical)
                     OptionButtonn = False
@@ -155,6 +155,7 @@ Public Module Cfg
 
 ErrHandler:
         MsgBox("File Reading error: " & Str(Err.Number), vbCritical)
+        FileClose(1)
         OptionButtonn = False
         Return OptionButtonn
     End Function
@@ -178,14 +179,14 @@ ErrHandler:
         AppDataPath = GetKeyAppDataPath()
         SlabFileName = AppDataPath + "\SlabEdit.txt"
         On Error Resume Next
-        FileOpen(FreeFile(), SlabFileName, OpenMode.Input, OpenAccess.Read)
+        FileOpen(1, SlabFileName, OpenMode.Input, OpenAccess.Read)
         If Err.Number <> 0 Then
             If Err.Number = 55 Then
                 FileClose(1)
                 Err.Clear()
                 ' Just try again
                 On Error Resume Next
-                FileOpen(FreeFile(), SlabFileName, OpenMode.Input, OpenAccess.Read)
+                FileOpen(1, SlabFileName, OpenMode.Input, OpenAccess.Read)
                 If Err.Number <> 0 Then
                     MsgBox("File Opening error: " & Str(Err.Number), vbCritical)
                     OptionButtonn = False
@@ -246,6 +247,7 @@ ErrHandler:
 
 ErrHandler:
         MsgBox("File Reading error: " & Str(Err.Number), vbCritical)
+        FileClose(1)
         OptionButtonn = False
         Return OptionButtonn
     End Function
@@ -407,7 +409,7 @@ ErrHandler:
         SlabFileName = AppDataPath + "\SlabData.txt"
         On Error Resume Next
         ' Output mode replaces any earlier contents of the file.
-        FileOpen(FreeFile(), SlabFileName, OpenMode.Output, OpenAccess.Write)
+        FileOpen(1, SlabFileName, OpenMode.Output, OpenAccess.Write)
         If Err.Number <> 0 Then
             MsgBox("File Creating error: " & Str(Err.Number), vbCritical)
             Return False
@@ -491,7 +493,7 @@ ErrHandler:
         End If
 
         FileClose(1)
-        Return SaveDefaultValues
+        Return True
 ErrHandler:
         MsgBox("Error:" & Err.Description, vbCritical)
         Return False
