@@ -1327,14 +1327,14 @@ Public Class Form1
                 jmp = False ' Whether the openings have to be recalculated
                 ZoneOk = False ' Whether the new solid zone values are assigned
                 ' With equal division both zones take the entered value. The width is solved with
-                ' a zone total of twice that value, e.g. 25 gives 50, and only a negative result
-                ' is refused.
+                ' a zone total of twice that value, e.g. 25 gives 50, and a result that is not
+                ' positive is refused.
                 If divid Then
                     ' Special case when the equal division is checked. Both solid
                     ' zones get the new value and the opening width is recalculated.
                     Block2 = 2 * TextVal
                     Axis = Definitions.Ανοίγματα(AxSlab, 0, Beam, NumOp, Block2)
-                    If Axis < 0 Then
+                    If Axis <= 0 Then
                         txt = "Το πλάτος των ανοιγμάτων προκύπτει μικρότερο από την ελάχιστη αποδεκτή τιμή!" & vbCr & _
                         "Δοκιμάστε να μειώσετε το πλήθος των ανοιγμάτων ή το πλάτος των Σ.Ζ."
                         MsgBox(txt, vbOKOnly + vbCritical, "Error!")
