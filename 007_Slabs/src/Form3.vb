@@ -42,6 +42,7 @@ Public Class Form3
         Dim oForm3b As New Form3b
         oForm3b.Text = "Επεξεργασία τύπου πλαστικότυπου"
         oForm3b.ShowDialog()
+        oForm3b.Dispose()
         oForm3b = Nothing
         If RenveriaRet = 1 Then
             FillForm3()
