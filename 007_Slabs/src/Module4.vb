@@ -192,6 +192,9 @@ Module Module4
 
         NoOfTypes = UBound(Cfg.PlastTypeList)
 
+        If System.IO.File.Exists(ZplTypeFile) Then
+            System.IO.File.Delete(ZplTypeFile)
+        End If
         FileOpen(1, ZplTypeFile, OpenMode.Binary, OpenAccess.Write)
         For i = 1 To NoOfTypes
             Ptype = Cfg.PlastTypeList(i)
