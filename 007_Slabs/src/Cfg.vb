@@ -601,4 +601,15 @@ ErrHandler:
 
         Return VbRet
     End Function
+    ''' <summary>
+    ''' True while the help viewer that Shell started with this process ID is still open. A viewer
+    ''' that the user has closed is started again by the Help buttons.
+    ''' </summary>
+    Public Function HelpViewerRunning(ByVal Pid As Integer) As Boolean
+        Try
+            Return Not System.Diagnostics.Process.GetProcessById(Pid).HasExited
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
 End Module

@@ -37,7 +37,7 @@ Public Class UserForm1
 
         ' A nonzero HelpFileHwnd holds the process ID returned by Shell, so an already opened
         ' viewer is brought forward instead of starting a second one.
-        If HelpFileHwnd = 0 Then
+        If HelpFileHwnd = 0 OrElse Not HelpViewerRunning(HelpFileHwnd) Then
             Dim Res As String
             Dim Dummy As Long
             Dim Av As String, Y As String, HelpSubject As String
@@ -214,6 +214,7 @@ Public Class UserForm1
         Dim SlabFrm As New SlabBlocks   'SlabFrm is an instance of the SlabBlocks form
 
         SlabFrm.ShowDialog()
+        SlabFrm.Dispose()
 
         If SlabSelResult = 1 Then
             SType.SelectedIndex = SlabIndex
