@@ -28,7 +28,7 @@ Public Class UserForm2
 
         ' HelpFileHwnd holds the Shell task id set below, so later clicks bring that viewer
         ' forward instead of starting another.
-        If HelpFileHwnd = 0 Then
+        If HelpFileHwnd = 0 OrElse Not HelpViewerRunning(HelpFileHwnd) Then
 
             Dim HelpFile As String
             Dim taskid As Long
