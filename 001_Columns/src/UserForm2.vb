@@ -328,7 +328,7 @@ Public Class UserForm2
 
         ' A value of 0 means the viewer has not been started from this form yet. Otherwise, the
         ' stored ID brings the running viewer forward instead of starting another one.
-        If Cfg.HelpFileHwnd = 0 Then 'Open our Help File
+        If Cfg.HelpFileHwnd = 0 OrElse Not HelpViewerRunning(Cfg.HelpFileHwnd) Then 'Open our Help File
             Dim regpath, keyname, acVersionNumber, HelpFilePath As String
             Dim KeyExist As Boolean
             acVersionNumber = GetKeyVersion()

@@ -188,7 +188,7 @@ Public Class UserForm3
                 ' and leaves the cached ID at 0.
                 On Error Resume Next
                 Err.Clear()
-                HelpFileHwnd = Shell("Hh.exe " & HelpFile, AppWinStyle.NormalFocus, False)
+                HelpFileHwnd = Shell("Hh.exe """ & HelpFile & """", AppWinStyle.NormalFocus, False)
 
                 If Err.Number <> 0 Then
                     MsgBox("Error: cannot open Help File (KeyReinf.chm)!", MsgBoxStyle.Critical)

@@ -77,7 +77,7 @@ Public Class ReinfForm
                 ' On Error Resume Next stays active for the rest of this handler.
                 On Error Resume Next
                 Err.Clear()
-                ReturnCode = Shell("Hh.exe " & Cmd, AppWinStyle.NormalFocus)
+                ReturnCode = Shell("Hh.exe """ & Cmd & """", AppWinStyle.NormalFocus)
                 If Err.Number <> 0 Then
                     MsgBox("Error: cannot open Help File (KeyReinf.chm)!", MsgBoxStyle.Critical)
                 Else

@@ -464,7 +464,7 @@ Public Class StirrupForm
         Dim Ent As Boolean
         Dim kv As String
         Dim helpstr, ActiveHelpdir, ActiveHelppath, CadSystem As String
-        If Cfg.HelpFileHwnd = 0 Then
+        If Cfg.HelpFileHwnd = 0 OrElse Not HelpViewerRunning(Cfg.HelpFileHwnd) Then
             kv = GetKeyVersion()
             CadSystem = "HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\BelsaFen\" & kv
             ActiveHelppath = kv & "Path"
@@ -481,7 +481,7 @@ Public Class StirrupForm
                 Err.Clear()
                 ' Shell returns the process ID. It is stored and later passed to AppActivate to
                 ' bring the existing help window forward instead of starting another.
-                HwndH = Shell("Hh.exe " & helpstr, vbNormalFocus)
+                HwndH = Shell("Hh.exe """ & helpstr & """", vbNormalFocus)
                 If Err.Number <> 0 Then
                     MsgBox("Error: cannot open Help File (KeyReinf.chm)!", MsgBoxStyle.Critical)
                 Else

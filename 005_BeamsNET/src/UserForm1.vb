@@ -38,7 +38,7 @@ Public Class UserForm1
     Dim RegIsOK As Boolean
     ' HelpFileHwnd holds the task id returned by Shell. Once set, later clicks bring that viewer
     ' forward instead of starting another.
-    If HelpFileHwnd = 0 Then
+    If HelpFileHwnd = 0 OrElse Not HelpViewerRunning(HelpFileHwnd) Then
       l_Value = GetKeyVersion()
       l_key = "HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\BelsaFen\" & l_Value
       l_name = l_Value & "Path"
@@ -51,7 +51,7 @@ Public Class UserForm1
         ' Shell failures are caught through Err here rather than as exceptions.
         On Error Resume Next
         Err.Clear()
-        TaskId = Shell("Hh.exe " & HelpFile, 1, False, -1)
+        TaskId = Shell("Hh.exe """ & HelpFile & """", 1, False, -1)
         If Err.Number <> 0 Then
           MsgBox("Error: cannot open Help File (KeyReinf.chm)!", vbCritical)
           Exit Sub

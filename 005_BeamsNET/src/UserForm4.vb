@@ -37,7 +37,7 @@ Public Class UserForm4
 
         ' Zero means no viewer has been started yet. Otherwise the process ID returned by Shell is
         ' reused to bring the existing viewer forward.
-        If HelpFileHwnd = 0 Then
+        If HelpFileHwnd = 0 OrElse Not HelpViewerRunning(HelpFileHwnd) Then
             StrVersion = GetKeyVersion()
             ' ενημέρωση path
             RKey = "HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node"

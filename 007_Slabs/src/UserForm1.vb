@@ -56,7 +56,7 @@ Public Class UserForm1
                 ' Shell failures set Err instead of raising, so the check below can report them.
                 On Error Resume Next
                 Err.Clear()
-                Dummy = Shell("Hh.exe " & Av, vbNormalFocus)
+                Dummy = Shell("Hh.exe """ & Av & """", vbNormalFocus)
                 If Err.Number <> 0 Then
                     MsgBox("Error: cannot open Help File (KeyReinf.chm)!", vbCritical + vbOKOnly)
                     Exit Sub

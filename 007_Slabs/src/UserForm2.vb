@@ -51,7 +51,7 @@ Public Class UserForm2
                 ' only a Shell failure shows the message.
                 On Error Resume Next
                 Err.Clear()
-                taskid = Shell("Hh.exe " & HelpFile, AppWinStyle.NormalFocus)
+                taskid = Shell("Hh.exe """ & HelpFile & """", AppWinStyle.NormalFocus)
                 If Err.Number <> 0 Then
                     MsgBox("Error: cannot open Help File (KeyReinf.chm)!", MsgBoxStyle.Critical)
                     Exit Sub
