@@ -89,7 +89,7 @@ Partial Public Class UserForm1
             End With
         Else
             e.Cancel = False
-            Cfg.ColAngle = Val(NewText)
+            Cfg.ColAngle = Atof(NewText)
             Angle.Text = TrailZero(Cfg.ColAngle)
             ' Column dimensions are refreshed only while the first tab is selected.
             If MultiPage1.SelectedIndex = 0 Then UpdateColDims()

@@ -36,7 +36,7 @@ Public Class UserForm2
             End With
         Else
             e.Cancel = False
-            Cfg.BlockRotation = Val(TextValue)
+            Cfg.BlockRotation = Atof(TextValue)
             Angle.Text = TrailZero(Cfg.BlockRotation)
         End If
     End Sub
