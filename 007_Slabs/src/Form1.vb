@@ -678,6 +678,7 @@ Public Class Form1
     Private Sub BlockImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BlockImage.Click
         Dim BlockForm As New SlabBlocks
         BlockForm.ShowDialog()
+        BlockForm.Dispose()
         If Cfg.SlabSelResult = 1 Then
             BlockImage.Image = Cfg.SlabPictures(Cfg.SlabIndex)
             Cfg.RegData(24) = TextUtilities.UserFormat(Cfg.SlabIndex, 0)

@@ -78,6 +78,7 @@ Public Class Form3
             RenveriaTypeCreation = True
             Dim oForm3b As New Form3b
             oForm3b.ShowDialog()
+            oForm3b.Dispose()
             oForm3b = Nothing
             If RenveriaRet = 1 Then
                 ' A newly created type is the last entry, so it becomes the selected one.

@@ -173,6 +173,7 @@ Public Class UserForm2
         Dim SelForm As New SlabBlocks
 
         SelForm.ShowDialog()
+        SelForm.Dispose()
 
         ' Only a result of 1 applies SlabIndex; setting SelectedIndex raises SelectedIndexChanged,
         ' which redraws the preview.
