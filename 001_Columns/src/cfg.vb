@@ -142,18 +142,17 @@ Public Module Cfg
 
         On Error Resume Next
 
-        ' Every later LineInput and FileClose uses file number 1, so this relies on FreeFile
-        ' returning 1. That holds only while no other file opened with FileOpen is still open.
-        FileOpen(FreeFile, Fname, OpenMode.Input, OpenAccess.Read)
+        ' Every later LineInput and FileClose uses file number 1, so the file is opened as 1.
+        FileOpen(1, Fname, OpenMode.Input, OpenAccess.Read)
 
         If Err.Number <> 0 Then
-            ' Error 55 means the file is already open, as after an earlier read that jumped to L0,
-            ' which does not close it. Channel 1 is closed and the open is tried once more.
+            ' Error 55 means file number 1 is already open. Channel 1 is closed and the open is
+            ' tried once more.
             If Err.Number = 55 Then
                 FileClose(1)
                 Err.Clear()
                 On Error Resume Next
-                FileOpen(FreeFile, Fname, OpenMode.Input, OpenAccess.Read)
+                FileOpen(1, Fname, OpenMode.Input, OpenAccess.Read)
                 If Err.Number <> 0 Then
                     MsgBox("File Opening error: " & Str(Err.Number), MsgBoxStyle.Critical)
                     ReadTempFile = False
@@ -352,6 +351,7 @@ Public Module Cfg
 
 L0:
         MsgBox("File Reading error: " & Str(Err.Number), MsgBoxStyle.Critical)
+        FileClose(1)
         ReadTempFile = False
     End Function
 
@@ -365,14 +365,14 @@ L0:
 
         On Error Resume Next
 
-        FileOpen(FreeFile, Fname, OpenMode.Input, OpenAccess.Read)
+        FileOpen(1, Fname, OpenMode.Input, OpenAccess.Read)
 
         If Err.Number <> 0 Then
             If Err.Number = 55 Then
                 FileClose(1)
                 Err.Clear()
                 On Error Resume Next
-                FileOpen(FreeFile, Fname, OpenMode.Input, OpenAccess.Read)
+                FileOpen(1, Fname, OpenMode.Input, OpenAccess.Read)
                 If Err.Number <> 0 Then
                     MsgBox("File Opening error: " & Str(Err.Number), MsgBoxStyle.Critical)
                     ReadEditTempFile = False
@@ -420,6 +420,7 @@ L0:
 
 L0:
         MsgBox("File Reading error: " & Str(Err.Number), MsgBoxStyle.Critical)
+        FileClose(1)
         ReadEditTempFile = False
     End Function
 
@@ -970,7 +971,7 @@ L0:
         On Error Resume Next
 
         ' Output mode replaces any earlier ColData.txt.
-        FileOpen(FreeFile, FName, OpenMode.Output, OpenAccess.Write)
+        FileOpen(1, FName, OpenMode.Output, OpenAccess.Write)
 
         If Err.Number <> 0 Then
             MsgBox("File Creating error: " & Str(Err.Number), MsgBoxStyle.Critical)
@@ -1168,7 +1169,7 @@ L0:
 
         On Error Resume Next
 
-        FileOpen(FreeFile, FName, OpenMode.Output, OpenAccess.Write)
+        FileOpen(1, FName, OpenMode.Output, OpenAccess.Write)
 
         If Err.Number <> 0 Then
             MsgBox("File Creating error: " & Str(Err.Number), MsgBoxStyle.Critical)

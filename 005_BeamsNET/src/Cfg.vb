@@ -110,9 +110,8 @@ Public Module Cfg
         ApplDir = GetKeyAppDataPath()
         TempIn = ApplDir & "\BeamData.txt"
         On Error Resume Next
-        ' Every read and the close below use file number 1, so this relies on FreeFile returning
-        ' 1, which holds while no other runtime file is open.
-        FileOpen(FreeFile(), TempIn, OpenMode.Input, OpenAccess.Read)
+        ' Every read and the close below use file number 1, so the file is opened as 1.
+        FileOpen(1, TempIn, OpenMode.Input, OpenAccess.Read)
         If Err.Number <> 0 Then
             ' Error 55 is the runtime's "file already open". File number 1 is closed and the open
             ' is retried once. Any other open error shows a message and returns False.
@@ -120,7 +119,7 @@ Public Module Cfg
                 FileClose(1)
                 Err.Clear()
                 On Error Resume Next
-                FileOpen(FreeFile(), TempIn, OpenMode.Input, OpenAccess.Read)
+                FileOpen(1, TempIn, OpenMode.Input, OpenAccess.Read)
                 If Err.Number <> 0 Then
                     MsgBox("File Opening error: " & Str(Err.Number), MsgBoxStyle.Critical)
                     ReadTempFile = False
@@ -210,7 +209,7 @@ Error_Handler:
         ApplDir = GetKeyAppDataPath()
         TempIn = ApplDir & "\BeamEdit.txt"
         On Error Resume Next
-        FileOpen(FreeFile(), TempIn, OpenMode.Input, OpenAccess.Read)
+        FileOpen(1, TempIn, OpenMode.Input, OpenAccess.Read)
         If Err.Number <> 0 Then
             ' Same recovery as in ReadTempFile: on error 55, file number 1 is closed and the open
             ' is retried once.
@@ -218,7 +217,7 @@ Error_Handler:
                 FileClose(1)
                 Err.Clear()
                 On Error Resume Next
-                FileOpen(FreeFile(), TempIn, OpenMode.Input, OpenAccess.Read)
+                FileOpen(1, TempIn, OpenMode.Input, OpenAccess.Read)
                 If Err.Number <> 0 Then
                     MsgBox("File Opening error: " & Str(Err.Number), MsgBoxStyle.Critical)
                     ReadEditTempFile = False
@@ -262,6 +261,7 @@ Error_Handler:
         Exit Function
 Error_Handler:
         MsgBox("File Reading error: " & Str(Err.Number), MsgBoxStyle.Critical)
+        FileClose(1)
         ReadEditTempFile = False
     End Function
     ' -------------------------------------------------------------------------------
@@ -953,7 +953,7 @@ Error_Handler:
         On Error Resume Next
         ' Output mode replaces any earlier file. The writes and the close use file number 1, as
         ' the readers do.
-        FileOpen(FreeFile(), DefIn, OpenMode.Output, OpenAccess.Write)
+        FileOpen(1, DefIn, OpenMode.Output, OpenAccess.Write)
         If Err.Number <> 0 Then
             MsgBox("File Creating error: " & Str(Err.Number), MsgBoxStyle.Critical)
             SaveDefaultValues = False
@@ -1240,7 +1240,7 @@ Error_Handler:
         BeamIn = ApplDir & "\BeamEdit.txt"
 
         On Error Resume Next
-        FileOpen(FreeFile(), BeamIn, OpenMode.Output, OpenAccess.Write)
+        FileOpen(1, BeamIn, OpenMode.Output, OpenAccess.Write)
         If Err.Number <> 0 Then
             MsgBox("File Creating error: " & Str(Err.Number), MsgBoxStyle.Critical)
             SaveMultValues = False

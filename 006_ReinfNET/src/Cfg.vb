@@ -1797,7 +1797,7 @@ L0:
 
         On Error Resume Next
 
-        FileOpen(FreeFile(), Fname, Microsoft.VisualBasic.OpenMode.Input, OpenAccess.Read, OpenShare.Default)
+        FileOpen(1, Fname, Microsoft.VisualBasic.OpenMode.Input, OpenAccess.Read, OpenShare.Default)
         ' Error 55 is the VB "file already open" error. The retry closes file number 1 and opens
         ' the file once more.
         If (Err.Number = 55) Then
@@ -1805,7 +1805,7 @@ L0:
             FileClose(1)
             Err.Clear()
             On Error Resume Next
-            FileOpen(FreeFile(), Fname, Microsoft.VisualBasic.OpenMode.Input, OpenAccess.Read, OpenShare.Default)
+            FileOpen(1, Fname, Microsoft.VisualBasic.OpenMode.Input, OpenAccess.Read, OpenShare.Default)
         End If
 
         ' Any remaining open error ends here. In that case the Xnums arrays are not reset and keep
