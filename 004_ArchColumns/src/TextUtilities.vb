@@ -14,7 +14,6 @@ Module TextUtilities
         ' GetSubStrings Function
         ' it returns a string array taken from the substring included
         ' between char1 and the next char1 in the string Text
-        ' Char1 can't be the first char of the string Text
         '----------------------------------------------------------
         Dim IndexFound As Integer
         Dim ArrayIndex As Short
@@ -40,7 +39,7 @@ Module TextUtilities
             If IndexFound = 0 Then
                 Stop1 = True
                 If CycleText <> "" Then
-                    ReDim Preserve StrUtilE(UBound(StrUtilE) + 1)
+                    If ArrayIndex > 0 Then ReDim Preserve StrUtilE(UBound(StrUtilE) + 1)
                     StrUtilE(UBound(StrUtilE)) = CycleText
                     CycleText = Mid(CycleText, IndexFound + 1)
                 End If
@@ -49,11 +48,10 @@ Module TextUtilities
                 ' empty pieces: "a,,b" gives {"a","b"}.
                 If IndexFound = 1 Then
                     CycleText = Mid(CycleText, 2)
+                    If ArrayIndex = 0 Then ArrayIndex = -1
                 Else
-                    ' ArrayIndex counts loop passes, not pieces. On the first pass the array is
-                    ' reset, which drops the whole Text stored at index 0. A leading Char1 uses up
-                    ' that pass, so index 0 then keeps the whole Text, hence the rule that Char1
-                    ' can't come first.
+                    ' Before the first piece is written, the whole Text stored at index 0 is
+                    ' dropped.
                     If ArrayIndex = 0 Then
                         ReDim StrUtilE(0)
                     Else
