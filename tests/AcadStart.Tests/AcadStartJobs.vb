@@ -37,6 +37,15 @@ Public Class AcadStartJobs
     End Sub
 
     <Fact>
+    Public Sub ACadWithoutProfilesIsReportedAndTheWindowStaysOpen()
+        Dim folder = NewRegistry()
+        IO.Directory.Delete(IO.Path.Combine(folder, "registry/HKEY_CURRENT_USER/Software/ZWSOFT/ZWCAD/2020/en-US/Profiles"), True)
+        RunForm1(Sub(f) CType(Ctl(f, "Combo1"), ComboBox).SelectedIndex = 1,
+                 Sub(box) Answer(box, "OK"),
+                 Sub(f) Click(f, "ExitButton"))
+    End Sub
+
+    <Fact>
     Public Sub FirstOpeningSeedsTheRecentFoldersWithDocumentsAndShowsThemShortened()
         NewRegistry()
         Const docs = "C:\Users\Μηχανικός\Documents\Σχέδια Στατικά"

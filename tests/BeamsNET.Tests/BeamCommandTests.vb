@@ -212,7 +212,7 @@ Public Class BeamCommandTests
         Assert.Equal(flags, Reg("Default\Beams", "MultValFlags"))
     End Sub
 
-    ''' <summary>Help on each dialog opens its topic of KeyReinf.chm.</summary>
+    ''' <summary>Help on each dialog opens its topic of KeyReinf.chm, again once its viewer is closed.</summary>
     <Theory>
     <InlineData("VbaBeam", "", "fm12_2")>
     Public Sub Help_OpensTopic(command As String, path As String, topic As String)
@@ -225,12 +225,12 @@ Public Class BeamCommandTests
             Dim steps = path.Split({","c}, StringSplitOptions.RemoveEmptyEntries).
                 Select(Function(b) CType(Sub(f As Form) Click(f, b), Action(Of Form))).ToList()
             steps.Add(Sub(f)
-                          Click(f, "Help")
+                          HelpTwice(f)
                           Click(f, "Cancel")
                       End Sub)
             Dim start As Func(Of Integer) = Function() CInt(GetType(Cfg).GetMethod(command).Invoke(Nothing, {NilArg()}))
             Assert.Equal(0, RunDialogs(start, steps.ToArray()))
-            Assert.Contains("Hh.exe " & folder & "\KeyReinf.chm::" & topic & ".htm", StubCalls())
+            Assert.Equal(2, Split(StubCalls(), "Hh.exe " & folder & "\KeyReinf.chm::" & topic & ".htm").Length - 1)
         Finally
             Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree(machineKey, False)
         End Try

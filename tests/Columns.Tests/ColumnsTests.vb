@@ -128,11 +128,11 @@ Public Class ColumnsRules
         IO.File.WriteAllLines(IO.Path.Combine(folder, "ColEdit.txt"), {"0", "K", "1", "40/60", "B", "", "", "", ""})
         Dim r = RunDialogs(Function() Start(func),
             Sub(f)
-                Click(f, "Help")
+                HelpTwice(f)
                 Click(f, "Cancel")
             End Sub)
         Assert.Equal(0, r)
-        Assert.Contains(folder & "\KeyReinf.chm::" & topic, StubCalls())
+        Assert.Equal(2, Split(StubCalls(), folder & "\KeyReinf.chm::" & topic).Length - 1)
     End Sub
 
     ' CheckColumnDim per shape: (ColData shape, box, typed, message box answer, row, column, stored after).

@@ -122,6 +122,14 @@ Public Module TestSupport
         Raise(Ctl(form, name), "OnClick", EventArgs.Empty)
     End Sub
 
+    ''' <summary>Clicks Help, lets the help viewer stand-in end, as a user closes it, and clicks Help again.</summary>
+    Public Sub HelpTwice(form As Control)
+        For i = 1 To 2
+            Click(form, "Help")
+            Threading.Thread.Sleep(1000)
+        Next
+    End Sub
+
     ''' <summary>Presses the button of a message box that has this text ("OK", "Yes", "No", ...).</summary>
     Public Sub Answer(box As Form, caption As String)
         For Each c In AllControls(box)

@@ -33,7 +33,7 @@ Public Class SlabsJobs
                 Click(f, "OK")
             End Sub,
             Sub(f)
-                Click(f, "Help")
+                HelpTwice(f)
                 Click(f, "OK")
             End Sub)
         Assert.Equal(1, ret)
@@ -44,7 +44,7 @@ Public Class SlabsJobs
         Assert.Equal("1U", RegValue(Defs, "SlabType"))
         Assert.Equal(";WidthOnly 0 ;SlabLetter Γ ;SlabNumber 5 ;SlabHeight 20 ;SlabType 1U ;DrawMultiple 1 ;NumStep 2",
                      SlabData(folder))
-        Assert.Contains("Hh.exe " & folder & "/Help\KeyReinf.chm::fm13_2.htm", StubCalls())
+        Assert.Equal(2, Split(StubCalls(), "Hh.exe " & folder & "/Help\KeyReinf.chm::fm13_2.htm").Length - 1)
     End Sub
 
     <Fact>
@@ -60,7 +60,7 @@ Public Class SlabsJobs
                 Type(f, "Dims", "22")
                 CType(Ctl(f, "OnlyHeight"), CheckBox).Checked = True
                 shown &= "|" & Ctl(f, "Number").Enabled
-                Click(f, "Help")
+                HelpTwice(f)
                 Click(f, "OK")
             End Sub)
         Assert.Equal(1, ret)
@@ -70,7 +70,7 @@ Public Class SlabsJobs
         Assert.Equal("22", RegValue(Defs, "SlabHeight"))
         Assert.Equal("1", RegValue(Defs, "WidthOnly"))
         Assert.Equal(";WidthOnly 1 ;SlabLetter Α ;SlabNumber 7 ;SlabHeight 22 ;SlabType 2H ;UseTType 1", SlabData(folder))
-        Assert.Contains("KeyReinf.chm::fm13_3.htm", StubCalls())
+        Assert.Equal(2, Split(StubCalls(), "KeyReinf.chm::fm13_3.htm").Length - 1)
     End Sub
 
     <Theory>
