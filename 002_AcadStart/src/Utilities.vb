@@ -49,11 +49,11 @@ Module Utilities
         'set Registry name
         SubKeyName = "Software\Autodesk\AutoCAD"
         'check existing keys
-        RetVal = Cad_GetRegistrySubkeys(&H80000001, SubKeyName, SubKeys, err_No)
+        RetVal = Cad_GetRegistrySubkeys(HKEY_CURRENT_USER, SubKeyName, SubKeys, err_No)
 
 
         SubKeyName1 = "Software\ZWSOFT\ZWCAD"
-        RetVal1 = Cad_GetRegistrySubkeys(&H80000001, SubKeyName1, SubKeys1, err_No)
+        RetVal1 = Cad_GetRegistrySubkeys(HKEY_CURRENT_USER, SubKeyName1, SubKeys1, err_No)
 
         ' If neither vendor key exists under HKEY_CURRENT_USER, the program stops.
         If RetVal = False And RetVal1 = False Then
@@ -65,7 +65,7 @@ Module Utilities
         ' Requires at least one subkey beyond slot 0.
         If RetVal = True And UBound(SubKeys) > 0 Then
             'find current AutoCAD version
-            RetVal = Cad_GetRegistryValue(&H80000001, SubKeyName, "CurVer", CurrentAcad, "", err_No)
+            RetVal = Cad_GetRegistryValue(HKEY_CURRENT_USER, SubKeyName, "CurVer", CurrentAcad, "", err_No)
             If RetVal = False Then
                 MsgBox("ZalbeNo error(2): cannot read AutoCAD current version!", vbCritical)
                 GoTo error1
@@ -106,7 +106,7 @@ Module Utilities
                 ProgramType = SubKeysAcad(i)
                 RegPath1 = SubKeyName & "\" & ProgramType
                 ReadRes = ""
-                RetVal = Cad_GetRegistryValue(&H80000001, RegPath1, "CurVer", ReadRes, "", err_No)
+                RetVal = Cad_GetRegistryValue(HKEY_CURRENT_USER, RegPath1, "CurVer", ReadRes, "", err_No)
                 If RetVal = False Then
                     MsgBox("ZalbeNo error(5): cannot read AutoCAD current version!", vbCritical)
                     GoTo error1
@@ -127,14 +127,14 @@ Module Utilities
                 RegPath1 = SubKeyName & "\" & ProgramType
                 ' Product subkeys are read from HKEY_LOCAL_MACHINE, while the CurVer values come
                 ' from HKEY_CURRENT_USER.
-                RetVal = Cad_GetRegistrySubkeys(&H80000002, RegPath1, SubKeys_n, err_No)
+                RetVal = Cad_GetRegistrySubkeys(HKEY_LOCAL_MACHINE, RegPath1, SubKeys_n, err_No)
                 If RetVal = False Then
                     ErrComment = "Error(6): Acad " & ProgramType
                 Else
                     For i1 = 1 To UBound(SubKeys_n)
                         ProgramRel = SubKeys_n(i1)
                         RegPath2 = RegPath1 & "\" & ProgramRel
-                        RetVal = Cad_GetRegistryValue(&H80000002, RegPath2, "ProductName", ProdVal1, "", err_No)
+                        RetVal = Cad_GetRegistryValue(HKEY_LOCAL_MACHINE, RegPath2, "ProductName", ProdVal1, "", err_No)
                         If RetVal = False Then
                             MsgBox("ZalbeNo error(8): cannot read AutoCAD Product Name!", vbCritical)
                             GoTo error1
@@ -168,7 +168,7 @@ Module Utilities
         'Search for Zwcad
         If RetVal1 = True And UBound(SubKeys1) > 0 Then
             'find current ZWCAD version
-            RetVal = Cad_GetRegistryValue(&H80000001, SubKeyName1, "CurVer", CurrentZcad, "", err_No)
+            RetVal = Cad_GetRegistryValue(HKEY_CURRENT_USER, SubKeyName1, "CurVer", CurrentZcad, "", err_No)
             If RetVal = False Then
                 MsgBox("ZalbeNo error(2): cannot read ZWCAD current version!", vbCritical)
                 GoTo error1
@@ -201,7 +201,7 @@ Module Utilities
             For i = 1 To Zcad_End
                 ProgramType = SubKeysZcad(i)
                 RegPath1 = SubKeyName1 & "\" & ProgramType
-                RetVal = Cad_GetRegistrySubkeys(&H80000002, RegPath1, SubKeys_n, err_No)
+                RetVal = Cad_GetRegistrySubkeys(HKEY_LOCAL_MACHINE, RegPath1, SubKeys_n, err_No)
                 If RetVal = False Then
                     ErrComment = "Error(6): Zwcad " & ProgramType
                 Else
@@ -271,7 +271,7 @@ Module Utilities
         Dim SubKeyName As String
 
         SubKeyName = "Software\BelsaFen\Applications\Zalbeno"
-        RetVal = Cad_GetRegistryValue(&H80000001, SubKeyName, "LastLaunched", sValue, "0", err_No)
+        RetVal = Cad_GetRegistryValue(HKEY_CURRENT_USER, SubKeyName, "LastLaunched", sValue, "0", err_No)
         ' The default "0" and Val together give 0 when the value is missing or not numeric.
         GetLastUsedAcad = CInt(Val(sValue))
 
@@ -284,7 +284,7 @@ Module Utilities
         SubKeyName = "Software\BelsaFen\Applications\Zalbeno"
         ' Str puts a leading space before non-negative numbers, for example Str(2) = " 2". Val in
         ' GetLastUsedAcad ignores that space when reading it back.
-        RetVal = Cad_SetRegistryValue(&H80000001, SubKeyName, "LastLaunched", Str(i), True, err_No)
+        RetVal = Cad_SetRegistryValue(HKEY_CURRENT_USER, SubKeyName, "LastLaunched", Str(i), True, err_No)
 
     End Sub
 
@@ -325,10 +325,10 @@ Module Utilities
         ' get AcadLocation value from registry. This value tell's the path of Application   
         SubKeyName = "Software\Autodesk\AutoCAD\" & AppPath
         ' Fills the module-level Apath as a side effect.
-        RetVal = Cad_GetRegistryValue(&H80000002, SubKeyName, "AcadLocation", Apath, "", err_No)
+        RetVal = Cad_GetRegistryValue(HKEY_LOCAL_MACHINE, SubKeyName, "AcadLocation", Apath, "", err_No)
         If RetVal = True Then
             SubKeyName = "Software\Autodesk\AutoCAD\" & AppPath & "\Profiles" 'Profiles directories is parent directory and not accesible from AutoCAD program directoy. 
-            RetVal = Cad_GetRegistrySubkeys(&H80000001, SubKeyName, SubKeys, err_No)
+            RetVal = Cad_GetRegistrySubkeys(HKEY_CURRENT_USER, SubKeyName, SubKeys, err_No)
             If RetVal = False Then
                 MsgBox("Error: no profiles were found!!!", vbOKOnly + vbCritical)
                 GetAcadProfiles = ErrComment
@@ -336,7 +336,7 @@ Module Utilities
                 ' The empty value name reads the default value of the Profiles key, which is
                 ' compared against the profile names as the current profile.
                 ' AcadMakeProfileCurrent writes the same value.
-                RetVal = Cad_GetRegistryValue(&H80000001, SubKeyName, "", CurrentProfile, "", err_No)
+                RetVal = Cad_GetRegistryValue(HKEY_CURRENT_USER, SubKeyName, "", CurrentProfile, "", err_No)
                 If RetVal = False Then
                     MsgBox("Error: cannot read current profile!!!", vbOKOnly + vbCritical)
                     GetAcadProfiles = ErrComment
@@ -381,15 +381,15 @@ error1:
         ' get Location value from registry. This value tell's the path of Application   
         SubKeyName = "Software\Zwsoft\Zwcad\" & AppPath
         ' Fills the module-level Zpath as a side effect.
-        RetVal = Cad_GetRegistryValue(&H80000002, SubKeyName, "Location", Zpath, "", err_No)
+        RetVal = Cad_GetRegistryValue(HKEY_LOCAL_MACHINE, SubKeyName, "Location", Zpath, "", err_No)
         If RetVal = True Then
             SubKeyName = "Software\Zwsoft\Zwcad\" & AppPath & "\Profiles"
-            RetVal = Cad_GetRegistrySubkeys(&H80000001, SubKeyName, SubKeys, err_No)
+            RetVal = Cad_GetRegistrySubkeys(HKEY_CURRENT_USER, SubKeyName, SubKeys, err_No)
             If RetVal = False Then
                 MsgBox("Error: no profiles were found for ZWCAD!!!", vbOKOnly + vbCritical)
                 GetZcadProfiles = ErrComment
             Else
-                RetVal = Cad_GetRegistryValue(&H80000001, SubKeyName, "", CurrentProfile, "", err_No)
+                RetVal = Cad_GetRegistryValue(HKEY_CURRENT_USER, SubKeyName, "", CurrentProfile, "", err_No)
                 If RetVal = False Then
                     MsgBox("Error: cannot read current profile for ZWCAD!!!", vbOKOnly + vbCritical)
                     GetZcadProfiles = ErrComment
@@ -425,7 +425,7 @@ error1:
         Dim SubKeyName As String, RetVal As Boolean, err_No As Long
 
         SubKeyName = "Software\Autodesk\AutoCAD\" & AppPath & "\Profiles"
-        RetVal = Cad_SetRegistryValue(&H80000001, SubKeyName, "", Profile, True, err_No)
+        RetVal = Cad_SetRegistryValue(HKEY_CURRENT_USER, SubKeyName, "", Profile, True, err_No)
         If RetVal = False Then
             MsgBox("Error: cannot write current profile to registry!!!", vbOKOnly + vbCritical)
         End If
@@ -437,7 +437,7 @@ error1:
         ' Registry key names are case-insensitive, so this is the same key GetZcadProfiles reads
         ' as "Zwsoft\Zwcad".
         SubKeyName = "Software\ZWSOFT\ZWCAD\" & AppPath & "\Profiles"
-        RetVal = Cad_SetRegistryValue(&H80000001, SubKeyName, "", Profile, True, err_No)
+        RetVal = Cad_SetRegistryValue(HKEY_CURRENT_USER, SubKeyName, "", Profile, True, err_No)
         If RetVal = False Then
             MsgBox("Error: cannot write current profile to registry!!!", vbOKOnly + vbCritical)
         End If
