@@ -48,10 +48,11 @@ Partial Public Class UserForm1
     ''' The same rules as PosText6_Validating, for the first five texts: the text of the active
     ''' standards set is kept, and a blank text is refused and put back.
     ''' </summary>
-    Private Sub PosTextCheck(Box As TextBox, ByRef Std As String, ByRef StdB As String, ByRef StdD As String)
+    Private Sub PosTextCheck(Box As TextBox, ByRef Std As String, ByRef StdB As String, ByRef StdD As String, e As System.ComponentModel.CancelEventArgs)
         Dim txt2val As String = Box.Text
         If AllBlanks(txt2val) Then
             MsgBox("Λάθος: το κείμενο δεν μπορεί να είναι κενό!", MsgBoxStyle.Critical)
+            e.Cancel = True
             If UseForeignStandards() Then
                 Box.Text = StdB
             ElseIf UseGermanStandards() Then
@@ -71,19 +72,19 @@ Partial Public Class UserForm1
         End If
     End Sub
     Private Sub PosText1_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles PosText1.Validating
-        PosTextCheck(PosText1, StandardText1, StandardText1B, StandardText1D)
+        PosTextCheck(PosText1, StandardText1, StandardText1B, StandardText1D, e)
     End Sub
     Private Sub PosText2_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles PosText2.Validating
-        PosTextCheck(PosText2, StandardText2, StandardText2B, StandardText2D)
+        PosTextCheck(PosText2, StandardText2, StandardText2B, StandardText2D, e)
     End Sub
     Private Sub PosText3_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles PosText3.Validating
-        PosTextCheck(PosText3, StandardText3, StandardText3B, StandardText3D)
+        PosTextCheck(PosText3, StandardText3, StandardText3B, StandardText3D, e)
     End Sub
     Private Sub PosText4_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles PosText4.Validating
-        PosTextCheck(PosText4, StandardText4, StandardText4B, StandardText4D)
+        PosTextCheck(PosText4, StandardText4, StandardText4B, StandardText4D, e)
     End Sub
     Private Sub PosText5_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles PosText5.Validating
-        PosTextCheck(PosText5, StandardText5, StandardText5B, StandardText5D)
+        PosTextCheck(PosText5, StandardText5, StandardText5B, StandardText5D, e)
     End Sub
 
     Private Sub MultiPage1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles MultiPage1.SelectedIndexChanged

@@ -27,6 +27,7 @@ Partial Public Class UserForm1
         txt2val = PosText6.Text
         If AllBlanks(txt2val) Then
             MsgBox("Λάθος: το κείμενο δεν μπορεί να είναι κενό!", MsgBoxStyle.Critical)
+            e.Cancel = True
             PosText6.Text = defvalue
             With PosText6
                 .Focus()
@@ -64,6 +65,7 @@ Partial Public Class UserForm1
         txt2val = PosText7.Text
         If AllBlanks(txt2val) Then
             MsgBox("Λάθος: το κείμενο δεν μπορεί να είναι κενό!", MsgBoxStyle.Critical)
+            e.Cancel = True
             PosText7.Text = defvalue
             With PosText7
                 .Focus()
@@ -533,6 +535,7 @@ Partial Public Class UserForm1
         txt2val = DiamText.Text
         If AllBlanks(txt2val) Then
             MsgBox("Λάθος: το κείμενο δεν μπορεί να είναι κενό!", MsgBoxStyle.Critical)
+            e.Cancel = True
             DiamText.Text = defvalue
             With DiamText
                 .Focus()
@@ -562,6 +565,7 @@ Partial Public Class UserForm1
 
         If AllBlanks(txt2val) Then
             MsgBox("Λάθος: το κείμενο δεν μπορεί να είναι κενό!", MsgBoxStyle.Critical)
+            e.Cancel = True
             SlashText.Text = defvalue
             With SlashText
                 .Focus()
@@ -871,6 +875,7 @@ Partial Public Class UserForm1
         txt2val = InWild.Text
         If AllBlanks(txt2val) Then
             MsgBox("Λάθος: το κείμενο δεν μπορεί να είναι κενό!", MsgBoxStyle.Critical)
+            e.Cancel = True
             InWild.Text = defvalue
             With InWild
                 .Focus()
@@ -895,6 +900,7 @@ Partial Public Class UserForm1
         txt2val = UpWild.Text
         If AllBlanks(txt2val) Then
             MsgBox("Λάθος: το κείμενο δεν μπορεί να είναι κενό!", MsgBoxStyle.Critical)
+            e.Cancel = True
             UpWild.Text = defvalue
             With UpWild
                 .Focus()
