@@ -56,10 +56,7 @@ Public Class ReinfForm
         Dim Atutor As String
         Dim OK As Boolean
 
-        If Cfg.HelpFileHwnd <> 0 AndAlso Not HelpViewerRunning(Cfg.HelpFileHwnd) Then
-            Cfg.HelpFileHwnd = 0
-        End If
-        If (Cfg.HelpFileHwnd = 0) Then
+        If (Cfg.HelpFileHwnd = 0) OrElse Not HelpViewerRunning(Cfg.HelpFileHwnd) Then
             Atutor = RegistryUtilities.GetKeyVersion()     ' extract version
             KeyBase = "HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\BelsaFen\\"
             ValueName = Atutor & "Path"

@@ -439,9 +439,8 @@ Module Definitions
         Dim fname As String
         Dim sPath As String = RegistryUtilities.GetKeyAppDataPath()
         fname = sPath + "\SlabData.txt"
-        Dim fnum As Integer = FreeFile()
         On Error Resume Next
-        FileOpen(fnum, fname, OpenMode.Output, OpenAccess.Write)
+        FileOpen(1, fname, OpenMode.Output, OpenAccess.Write)
         If Err.Number <> 0 Then
             MsgBox("File Creating error: " & Str(Err.Number))
             Exit Sub
@@ -449,29 +448,29 @@ Module Definitions
 
         ' The drawing script reads this layout: a ";name" line followed by its value, in the order
         ' Xn, Xsz1, Xsz2, Yn, Ysz1, Ysz2.
-        PrintLine(fnum, ";Xn")
+        PrintLine(1, ";Xn")
         Xres = CStr(sX)
-        PrintLine(fnum, Xres)
-        PrintLine(fnum, ";Xsz1")
+        PrintLine(1, Xres)
+        PrintLine(1, ";Xsz1")
         ' CStr formats with the current culture, so the decimal separator follows the Windows
         ' locale.
         Xres = CStr(sX1)
-        PrintLine(fnum, Xres)
-        PrintLine(fnum, ";Xsz2")
+        PrintLine(1, Xres)
+        PrintLine(1, ";Xsz2")
         Xres = CStr(sX2)
-        PrintLine(fnum, Xres)
+        PrintLine(1, Xres)
 
-        PrintLine(fnum, ";Yn")
+        PrintLine(1, ";Yn")
         Xres = CStr(sY)
-        PrintLine(fnum, Xres)
-        PrintLine(fnum, ";Ysz1")
+        PrintLine(1, Xres)
+        PrintLine(1, ";Ysz1")
         Xres = CStr(sY1)
-        PrintLine(fnum, Xres)
-        PrintLine(fnum, ";Ysz2")
+        PrintLine(1, Xres)
+        PrintLine(1, ";Ysz2")
         Xres = CStr(sY2)
-        PrintLine(fnum, Xres)
+        PrintLine(1, Xres)
 
-        FileClose(fnum)
+        FileClose(1)
 
     End Sub
 
