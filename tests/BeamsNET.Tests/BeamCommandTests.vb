@@ -215,6 +215,7 @@ Public Class BeamCommandTests
     ''' <summary>Help on each dialog opens its topic of KeyReinf.chm, again once its viewer is closed.</summary>
     <Theory>
     <InlineData("VbaBeam", "", "fm12_2")>
+    <InlineData("VbaBeam", "Reinf,StirPykn", "fm12_211")>
     Public Sub Help_OpensTopic(command As String, path As String, topic As String)
         Dim folder = NewBeamData()
         WriteEditData(folder)
